@@ -1,0 +1,191 @@
+''' <summary>One test a job of the card-box trainer, through frmMain as the program opens it.</summary>
+Public Class FrmMainTests
+    Inherits UI
+
+    Private Function Words() As String
+        Return DB.GetData("select DATA_A,DATA_B,LEVEL_W from DATA order by ID")
+    End Function
+
+    <Fact>
+    Public Sub DeckListIsLoadedOnStart()
+        Seed()
+        Form.Show()
+        Assert.Equal({"1,Englisch"}, Form.ComboBox1.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub CreateDeckOrCancel()
+        Form.Show()
+        Form.cmdNew.PerformClick()
+        Form.txtNewCardName.Text = "Latein"
+        Form.cmdNewCardCancle.PerformClick()
+        Assert.False(Form.pnlNewCard.Visible)
+        Assert.Equal("", Form.txtNewCardName.Text)
+
+        Form.cmdNew.PerformClick()
+        Form.txtNewCardName.Text = "O'Neil"
+        Form.txtNewCardDescription.Text = "Namen"
+        Answer(DialogResult.OK)
+        Form.cmdNewCardCreate.PerformClick()
+        Assert.Equal("1,O'Neil,Namen,0,0,0,0,0", DB.GetData("select * from MAIN"))
+        Assert.Contains("1,O'Neil", Form.ComboBox1.Items.Cast(Of String)())
+        Assert.Equal({"Neu Kartei erstellen"}, Captions)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteDeckAfterConfirmation()
+        Seed("Haus,house,1")
+        Form.Show()
+        Form.ComboBox1.SelectedIndex = 0
+        Answer(DialogResult.No)
+        Form.cmdDelete.PerformClick()
+        Assert.Equal("1,Englisch", DB.GetData("select ID,NAME from MAIN"))
+
+        Form.ComboBox1.SelectedIndex = 0
+        Answer(DialogResult.Yes, DialogResult.OK)
+        Form.cmdDelete.PerformClick()
+        Assert.Equal("", DB.GetData("select ID from MAIN") & DB.GetData("select ID from DATA"))
+        Assert.Equal({"Kartei Löschen", "Kartei Löschen", "Kartei Löschen"}, Captions)
+    End Sub
+
+    <Fact>
+    Public Sub OpenDeckAndGoBackToMenu()
+        Seed()
+        OpenDeck()
+        Assert.Equal("Englisch", Form.lblKarteiName.Text)
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Form.cmdExit.PerformClick()
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlMainMenu))
+    End Sub
+
+    <Fact>
+    Public Sub AddOneWord()
+        Seed()
+        OpenDeck(0)
+        Assert.True(Form.pnlAddWord.Visible)
+        Form.txtAddWordsQuestion.Text = "Haus"
+        Answer(DialogResult.OK)
+        Form.cmdAddWordsAdd.PerformClick()
+        Assert.Equal("", Words())
+
+        Form.txtAddWordsAnswer.Text = "house"
+        Answer(DialogResult.OK)
+        Form.cmdAddWordsAdd.PerformClick()
+        Assert.Equal("Haus,house,1", Words())
+        Assert.False(Form.pnlAddWord.Visible)
+        Assert.Equal({"Fehler", ""}, Captions)
+    End Sub
+
+    <Fact>
+    Public Sub ImportWordList()
+        Dim List As String = Path.GetTempFileName() & ".txt"
+        File.WriteAllText(List, "Haus;house" & vbCrLf & "Baum;tree" & vbCrLf)
+        Seed()
+        OpenDeck(0)
+        Form.rdbList.Checked = True
+        Answer(DialogResult.OK)
+        Form.cmdAddWordsAdd.PerformClick()
+        Answer(List, DialogResult.OK)
+        Form.cmdAddWordsSearch.PerformClick()
+        Assert.Equal(List, Form.txtAddWordsPath.Text)
+        Answer(DialogResult.OK)
+        Form.cmdAddWordsAdd.PerformClick()
+        File.Delete(List)
+        Assert.Equal("Haus,house,1;Baum,tree,1", Words())
+        Assert.Equal("Fehler", Captions(0))
+    End Sub
+
+    <Fact>
+    Public Sub EditWordChosenInList()
+        Seed("Haus,house,1", "Baum,tree,2")
+        OpenDeck(1)
+        Form.lsbChangeWordsList.SelectedIndex = 1
+        Assert.Equal("Baum", Form.txtChangeWordsQuestion.Text)
+        Form.txtChangeWordsAnswer.Text = "wood"
+        Form.cmdChangeWordsChange.PerformClick()
+        Assert.Equal("Haus,house,1;Baum,wood,2", Words())
+        Assert.Equal("2,Baum,wood,2", Form.lsbChangeWordsList.Items(1))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveCheckedWordsAfterConfirmation()
+        Seed("Haus,house,1", "Baum,tree,1")
+        OpenDeck(2)
+        Form.clbRemoveWordsList.SetItemChecked(0, True)
+        Answer(DialogResult.Yes, DialogResult.OK)
+        Form.cmdRemoveWordsRemove.PerformClick()
+        Assert.Equal("Baum,tree,1", Words())
+        Assert.False(Form.pnlRemoveWords.Visible)
+        Assert.Empty(Form.clbRemoveWordsList.Items)
+    End Sub
+
+    <Fact>
+    Public Sub SaveLevelModes()
+        Seed()
+        OpenDeck()
+        Form.cmdConfig.PerformClick()
+        Form.cmbCardConfig3.SelectedIndex = 2
+        Form.cmbCardConfig5.SelectedIndex = 1
+        Answer(DialogResult.OK)
+        Form.cmdCardConfigSave.PerformClick()
+        Assert.Equal("0,0,2,0,1", DB.GetData("select LEVEL1_1_MODE,LEVEL1_2_MODE,LEVEL1_3_MODE,LEVEL1_4_MODE,LEVEL1_5_MODE from MAIN"))
+        Assert.False(Form.pnlCardConfig.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TrainLevelToTheEnd()
+        Seed("Haus,house,2", "Baum,tree,2")
+        Dim Answers As New Dictionary(Of String, String) From {{"Haus", "house"}, {"Baum", "tree"}}
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 1
+        Form.cmdTrain.PerformClick()
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlTrainingMenu))
+        Assert.Equal("1 / 2", Form.lblWords.Text)
+        Dim First As String = Form.lblTrainingQuestion.Text
+        Form.txtTrainingAnswer.Text = Answers(First)
+        Form.cmdTrainingCheck.PerformClick()
+        Assert.EndsWith("Richtige Antwort", Form.txtTrainingAnswer.Text)
+        Assert.False(Form.cmdTrainingCheck.Enabled)
+
+        Form.cmdTrainingNext.PerformClick()
+        Assert.Equal("2 / 2", Form.lblWords.Text)
+        Dim Second As String = Form.lblTrainingQuestion.Text
+        Form.txtTrainingAnswer.Text = "falsch"
+        Form.cmdTrainingCheck.PerformClick()
+        Assert.EndsWith("Richtige Antwort :" & vbNewLine & Answers(Second), Form.txtTrainingAnswer.Text)
+
+        Answer(DialogResult.OK)
+        Form.cmdTrainingNext.PerformClick()
+        Assert.Equal({"Abgeschlossen"}, Captions)
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Assert.Equal("3", DB.GetData("select LEVEL_W from DATA where DATA_A='" & First & "'"))
+        Assert.Equal("1", DB.GetData("select LEVEL_W from DATA where DATA_A='" & Second & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelTrainingAfterConfirmation()
+        Seed("Haus,house,1", "Baum,tree,1")
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 0
+        Form.cmdTrain.PerformClick()
+        Form.txtTrainingAnswer.Text = If(Form.lblTrainingQuestion.Text = "Haus", "house", "tree")
+        Form.cmdTrainingCheck.PerformClick()
+        Answer(DialogResult.No)
+        Form.cmdTrainingExit.PerformClick()
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlTrainingMenu))
+        Answer(DialogResult.Yes)
+        Form.cmdTrainingExit.PerformClick()
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Assert.Equal("3", DB.GetData("select sum(LEVEL_W) from DATA"))
+    End Sub
+
+    <Fact>
+    Public Sub HoverShowsDescription()
+        Form.Show()
+        Dim Hover = Sub(Button As Button, Method As String) GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Button, {EventArgs.Empty})
+        Hover(Form.cmdNew, "OnMouseEnter")
+        Assert.Equal("Neue Kartei erstellen.", Form.lblDescriptionMain.Text)
+        Hover(Form.cmdNew, "OnMouseLeave")
+        Assert.Equal("", Form.lblDescriptionMain.Text)
+    End Sub
+End Class
