@@ -21,6 +21,7 @@ Public Class clsTrain
     Private UsedWords As Integer
     Private Direction As Short   '0=a-b 1=b-a 2=media
     Private ActualQuestionDirection As Integer
+    Private ActualPosition As Integer
 
     Public Function Inizialize(ByVal Level As Integer, ByVal Card As Integer, ByVal clsDB As clsDB, ByVal intDirection As Integer) As String
         DB = clsDB
@@ -61,11 +62,17 @@ Public Class clsTrain
         End Select
         UsedWords += 1
         OpenWordList(Random).Used = True
+        ActualPosition = Random
 
         Return TempName
     End Function
 
+    ''' <summary>
+    ''' The answer to the question handed out last: the side that checkSolution compares against.
+    ''' </summary>
     Public Function getSolution() As String
+        If Direction = 1 OrElse (Direction = 2 AndAlso ActualQuestionDirection = 2) Then Return OpenWordList(ActualPosition).DataA
+        Return OpenWordList(ActualPosition).DataB
     End Function
 
     ''' <summary>

@@ -207,6 +207,12 @@ Public Class frmMain
                     txtTrainingAnswer.Text = ""
                     lblWordCount.Text = ""
                 End If
+            Case "cmdTrainingSolution"
+                ' Showing the solution leaves only Next enabled, as checking an answer does.
+                cmdTrainingCheck.Enabled = False
+                cmdTrainingSolution.Enabled = False
+                cmdTrainingNext.Enabled = True
+                txtTrainingAnswer.Text = Train.getSolution
             Case "cmdConfig"
         End Select
     End Sub
@@ -271,9 +277,9 @@ Public Class frmMain
 
         ' Counts only the words of the open card at the selected level.
         Data = DB.GetData("select ID from DATA where KARTEI_ID=" & CStr(OpenCard) & " and LEVEL_W=" & cmbLevel.Text)
-        ' GetUpperBound is one less than the number of pieces, so the count equals the number of
-        ' ";" characters in the result; "3;5;8;" splits into four pieces and shows 3.
-        AnzahlWörter = Data.Split(";").GetUpperBound(0)
+        ' GetData joins the IDs with ";" and adds none at the end, so "3;5;8" splits into three
+        ' pieces and shows 3; an empty result means no words.
+        AnzahlWörter = If(Data = "", 0, Data.Split(";").GetUpperBound(0) + 1)
         lblWordCount.Text = CStr(AnzahlWörter)
     End Sub
 

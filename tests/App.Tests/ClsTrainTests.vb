@@ -36,17 +36,20 @@ Public Class ClsTrainTests
         Dim Trainer = Train(1, 0)
         Dim Question() As String = Ask(Trainer)
         Assert.Equal("Haus", Question(0))
+        Assert.Equal("house", Trainer.getSolution())
         Assert.Equal("OK", Trainer.checkSolution("house", CInt(Question(1))))
         Trainer = Train(1, 1)
         Question = Ask(Trainer)
         Assert.Equal("house", Question(0))
+        Assert.Equal("Haus", Trainer.getSolution())
         Assert.Equal("OK", Trainer.checkSolution("Haus", CInt(Question(1))))
         Dim Asked As New HashSet(Of String)
         For i As Integer = 1 To 40
             Trainer = Train(1, 2)
             Question = Ask(Trainer)
             Asked.Add(Question(0))
-            Assert.Equal("OK", Trainer.checkSolution(If(Question(0) = "Haus", "house", "Haus"), CInt(Question(1))))
+            Assert.Equal(If(Question(0) = "Haus", "house", "Haus"), Trainer.getSolution())
+            Assert.Equal("OK", Trainer.checkSolution(Trainer.getSolution(), CInt(Question(1))))
         Next
         Assert.Equal(2, Asked.Count)
     End Sub

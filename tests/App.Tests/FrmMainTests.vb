@@ -188,4 +188,32 @@ Public Class FrmMainTests
         Hover(Form.cmdNew, "OnMouseLeave")
         Assert.Equal("", Form.lblDescriptionMain.Text)
     End Sub
+    <Fact>
+    Public Sub LevelShowsItsWordCount()
+        Seed("Haus,house,1", "Baum,tree,2", "Berg,mountain,2", "Tal,valley,2")
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 2
+        Assert.Equal("0", Form.lblWordCount.Text)
+        Answer(DialogResult.OK)
+        Form.cmdTrain.PerformClick()
+        Assert.Equal({"Leer"}, Captions)
+        Form.cmbLevel.SelectedIndex = 1
+        Assert.Equal("3", Form.lblWordCount.Text)
+        Form.cmbLevel.SelectedIndex = 0
+        Assert.Equal("1", Form.lblWordCount.Text)
+        Form.cmdTrain.PerformClick()
+        Assert.Equal("Haus", Form.lblTrainingQuestion.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SolutionButtonShowsAnswer()
+        Seed("Haus,house,1")
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 0
+        Form.cmdTrain.PerformClick()
+        Form.cmdTrainingSolution.PerformClick()
+        Assert.Equal("house", Form.txtTrainingAnswer.Text)
+        Assert.True(Form.cmdTrainingNext.Enabled)
+        Assert.False(Form.cmdTrainingCheck.Enabled Or Form.cmdTrainingSolution.Enabled)
+    End Sub
 End Class
