@@ -1,0 +1,54 @@
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Linq;
+using System.Windows.Forms;
+
+/// <summary>
+/// Drives the windows as a person would: finds controls by name, clicks them and answers modal windows.
+/// Every window still open when a test ends is closed.
+/// </summary>
+public abstract class UI : IDisposable
+{
+    /// <summary>Captions of the modal windows answered by Answer, in order.</summary>
+    protected readonly List<string> Captions = new List<string>();
+
+    protected static T Find<T>(Control parent, string name) where T : Control => (T)parent.Controls.Find(name, true)[0];
+
+    protected static void Click(Control parent, string name) => Find<Button>(parent, name).PerformClick();
+
+    protected static T Open<T>() where T : Form => Application.OpenForms.OfType<T>().Last();
+
+    /// <summary>
+    /// Answers the next modal windows that open, one result each: a message box is closed with the
+    /// result; a file dialog gets fileName typed into its name box and is accepted.
+    /// </summary>
+    protected void Answer(string fileName, params DialogResult[] results)
+    {
+        var queue = new Queue<DialogResult>(results);
+        var clock = new Timer { Interval = 30 };
+        clock.Tick += (sender, e) =>
+        {
+            foreach (Form window in new ArrayList(Application.OpenForms))
+            {
+                if (!window.Modal || queue.Count == 0) continue;
+                Captions.Add(window.Text);
+                var result = queue.Dequeue();
+                if (fileName == null)
+                {
+                    window.DialogResult = result;
+                    continue;
+                }
+                window.Controls.OfType<ComboBox>().Last(box => box.GetType() == typeof(ComboBox)).Text = fileName;
+                ((Button)window.AcceptButton).PerformClick();
+            }
+            if (queue.Count == 0) clock.Dispose();
+        };
+        clock.Start();
+    }
+
+    public virtual void Dispose()
+    {
+        foreach (Form window in new ArrayList(Application.OpenForms)) window.Dispose();
+    }
+}
