@@ -425,9 +425,8 @@ namespace SmartDeviceApplication1
 					int tmp = 0;
 					// Replaces every match of the selection with the separator, left to right and
 					// without overlap. Example: text "a;b;c", selection ";", gives "a" + sep + "b"
-					// + sep + "c". The loop bound stops one position early, so a match ending
-					// exactly at the last character is not replaced.
-					for (int i = 0; i < satz.Length-auswahl.Length; i++) 
+					// + sep + "c". The loop runs up to the last position a match can start at.
+					for (int i = 0; i <= satz.Length-auswahl.Length; i++) 
 					{
 						if (satz.Substring(i,auswahl.Length).Equals(auswahl)) 
 						{
@@ -482,7 +481,7 @@ namespace SmartDeviceApplication1
 					string ausgabe = "";
 					int tmp = 0;
 					// Same replace-all walk as in separatorButton_Click, using the line separator.
-					for (int i = 0; i < satz.Length-auswahl.Length; i++) 
+					for (int i = 0; i <= satz.Length-auswahl.Length; i++) 
 					{
 						if (satz.Substring(i,auswahl.Length).Equals(auswahl)) 
 						{

@@ -221,6 +221,80 @@ namespace SmartDeviceApplication1
         #endregion
 
         /*
+        * Liest die Vokabelzeilen in die Felder ein (zwei Plätze je Zeile: die beiden Seiten und ihre Kisten), merkt sich
+        * die gewählten Lektionen und bereitet den Trainer für START vor.
+        */
+        private void startTrainer()
+        {
+            vokabelnFeldSprache = new string[vokabeln.Count * 2];
+            kisteSprache = new int[vokabeln.Count * 2];
+            vokabeln2 = new ArrayList();
+            auswahl = new ArrayList();
+            foreach (string nummer in letzteWahl.Split(CsatzSeparator))
+                if (nummer.Trim() != "")
+                    auswahl.Add(int.Parse(nummer));
+
+            for (int i = 0; i < vokabeln.Count; i++)
+            {
+                string[] teile = ((string)vokabeln[i]).Split(Cseparator);
+                vokabelnFeldSprache[i * 2] = teile[0];
+                vokabelnFeldSprache[i * 2 + 1] = teile.Length > 1 ? teile[1] : "";
+                // A line without boxes is new and starts in box 1.
+                kisteSprache[i * 2] = teile.Length > 2 ? int.Parse(teile[2]) : 1;
+                kisteSprache[i * 2 + 1] = teile.Length > 3 ? int.Parse(teile[3]) : 1;
+                // Lesson lines are kept for speicherVokabeln but never trained. Without a chosen
+                // lesson every word is trained.
+                if (auswahl.Count == 0 && !lektionen.Contains(i))
+                    vokabeln2.Add(i);
+            }
+
+            // Lesson n (counted from 1) starts at line lektionen[n - 1] and holds the
+            // anzahlArray[n - 1] lines after it.
+            foreach (int n in auswahl)
+                for (int i = 1; i <= (int)anzahlArray[n - 1]; i++)
+                    vokabeln2.Add((int)lektionen[n - 1] + i);
+
+            themaLabel.Text = thema;
+            linkerButton.Visible = false;
+            status = "neu";
+        }
+
+        /*
+        * Zählt die zu lernenden Vokabeln je Kiste auf der abgefragten Seite; der Index ist die Kistennummer.
+        */
+        private int[] anzahlenBestimmen(int[] kisten, int seite)
+        {
+            int groessteKiste = maxKisten;
+            foreach (int i in vokabeln2)
+                groessteKiste = Math.Max(groessteKiste, kisten[i * 2 + seite]);
+            int[] anzahl = new int[groessteKiste + 1];
+            foreach (int i in vokabeln2)
+                anzahl[kisten[i * 2 + seite]]++;
+            return anzahl;
+        }
+
+        /*
+        * Die Antwort war richtig: die abgefragte Seite kommt eine Kiste höher, höchstens in die Kiste maxKisten.
+        */
+        private void wahrWeiter()
+        {
+            if (kisteSprache[(int)en.Current] < maxKisten)
+                kisteSprache[(int)en.Current]++;
+            richtigBeantwortet++;
+            holNaechstes();
+        }
+
+        /*
+        * Die Antwort war falsch: die abgefragte Seite kommt zurück in die Kiste 1.
+        */
+        private void falschWeiter()
+        {
+            kisteSprache[(int)en.Current] = 1;
+            falschBeantwortet++;
+            holNaechstes();
+        }
+
+        /*
         * Holt sich alle Vokabeln der gewählten Kiste in zufälliger Reihenfolge.
         */
         private IEnumerator holGemischtenKistenEnumerator(int kiste)
@@ -575,7 +649,7 @@ namespace SmartDeviceApplication1
                 text = teiltext[0];
             }
             
-            if (anzeige == 1)
+            if (anzeige == 1 && !keinSatz)
             {
                 if (teiltext.Length == 2 && (teiltext[1] != null))
                 {

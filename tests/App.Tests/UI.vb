@@ -25,25 +25,33 @@ Public MustInherit Class UI
 
     ''' <summary>
     ''' Answers the next modal windows that open, one result each: a message box is closed with the
-    ''' result; a file dialog gets FileName typed into its name box and is accepted.
+    ''' result; a file dialog gets FileName typed into its name box and is accepted, again on each tick
+    ''' until it has closed.
     ''' </summary>
     Protected Sub Answer(ByVal FileName As String, ByVal ParamArray Results() As DialogResult)
         Dim Queue As New Queue(Of DialogResult)(Results)
         Dim Clock As New Timer With {.Interval = 30}
+        Dim Answered As Form = Nothing
+        Dim Result As DialogResult
         AddHandler Clock.Tick,
             Sub()
-                For Each Window As Form In New ArrayList(Application.OpenForms)
-                    If Not Window.Modal OrElse Queue.Count = 0 Then Continue For
-                    Captions.Add(Window.Text)
-                    If FileName Is Nothing Then
-                        Window.DialogResult = Queue.Dequeue()
-                    Else
-                        Queue.Dequeue()
-                        Window.Controls.OfType(Of ComboBox)().Last(Function(Box) Box.GetType() Is GetType(ComboBox)).Text = FileName
-                        CType(Window.AcceptButton, Button).PerformClick()
+                Dim Window As Form = New ArrayList(Application.OpenForms).Cast(Of Form)().LastOrDefault(Function(F) F.Modal)
+                If Window Is Nothing OrElse (Window Is Answered AndAlso FileName Is Nothing) Then Return
+                If Window IsNot Answered Then
+                    If Queue.Count = 0 Then
+                        Clock.Dispose()
+                        Return
                     End If
-                Next
-                If Queue.Count = 0 Then Clock.Dispose()
+                    Captions.Add(Window.Text)
+                    Result = Queue.Dequeue()
+                    Answered = Window
+                End If
+                If FileName Is Nothing Then
+                    Window.DialogResult = Result
+                    Return
+                End If
+                Window.Controls.OfType(Of ComboBox)().Last(Function(Box) Box.GetType() Is GetType(ComboBox)).Text = FileName
+                CType(Window.AcceptButton, Button).PerformClick()
             End Sub
         Clock.Start()
     End Sub

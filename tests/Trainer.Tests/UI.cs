@@ -21,28 +21,37 @@ public abstract class UI : IDisposable
 
     /// <summary>
     /// Answers the next modal windows that open, one result each: a message box is closed with the
-    /// result; a file dialog gets fileName typed into its name box and is accepted.
+    /// result; a file dialog gets fileName typed into its name box and is accepted, again on each tick
+    /// until it has closed.
     /// </summary>
     protected void Answer(string fileName, params DialogResult[] results)
     {
         var queue = new Queue<DialogResult>(results);
         var clock = new Timer { Interval = 30 };
+        Form answered = null;
+        var result = DialogResult.None;
         clock.Tick += (sender, e) =>
         {
-            foreach (Form window in new ArrayList(Application.OpenForms))
+            var window = new ArrayList(Application.OpenForms).Cast<Form>().LastOrDefault(f => f.Modal);
+            if (window == null || window == answered && fileName == null) return;
+            if (window != answered)
             {
-                if (!window.Modal || queue.Count == 0) continue;
-                Captions.Add(window.Text);
-                var result = queue.Dequeue();
-                if (fileName == null)
+                if (queue.Count == 0)
                 {
-                    window.DialogResult = result;
-                    continue;
+                    clock.Dispose();
+                    return;
                 }
-                window.Controls.OfType<ComboBox>().Last(box => box.GetType() == typeof(ComboBox)).Text = fileName;
-                ((Button)window.AcceptButton).PerformClick();
+                Captions.Add(window.Text);
+                result = queue.Dequeue();
+                answered = window;
             }
-            if (queue.Count == 0) clock.Dispose();
+            if (fileName == null)
+            {
+                window.DialogResult = result;
+                return;
+            }
+            window.Controls.OfType<ComboBox>().Last(box => box.GetType() == typeof(ComboBox)).Text = fileName;
+            ((Button)window.AcceptButton).PerformClick();
         };
         clock.Start();
     }
