@@ -33,6 +33,7 @@ Public MustInherit Class UI
         Dim Clock As New Timer With {.Interval = 30}
         Dim Answered As Form = Nothing
         Dim Result As DialogResult
+        Dim Ticks As Integer = 0
         AddHandler Clock.Tick,
             Sub()
                 Dim Window As Form = New ArrayList(Application.OpenForms).Cast(Of Form)().LastOrDefault(Function(F) F.Modal)
@@ -50,6 +51,9 @@ Public MustInherit Class UI
                     Window.DialogResult = Result
                     Return
                 End If
+                ' A file dialog shown for the first time takes a while before it accepts a name.
+                Ticks += 1
+                If Ticks < 10 Then Return
                 Window.Controls.OfType(Of ComboBox)().Last(Function(Box) Box.GetType() Is GetType(ComboBox)).Text = FileName
                 CType(Window.AcceptButton, Button).PerformClick()
             End Sub

@@ -30,6 +30,7 @@ public abstract class UI : IDisposable
         var clock = new Timer { Interval = 30 };
         Form answered = null;
         var result = DialogResult.None;
+        int ticks = 0;
         clock.Tick += (sender, e) =>
         {
             var window = new ArrayList(Application.OpenForms).Cast<Form>().LastOrDefault(f => f.Modal);
@@ -50,6 +51,8 @@ public abstract class UI : IDisposable
                 window.DialogResult = result;
                 return;
             }
+            // A file dialog shown for the first time takes a while before it accepts a name.
+            if (++ticks < 10) return;
             window.Controls.OfType<ComboBox>().Last(box => box.GetType() == typeof(ComboBox)).Text = fileName;
             ((Button)window.AcceptButton).PerformClick();
         };
