@@ -37,19 +37,17 @@ Public Class Connection
 End Class
 
 Public Class Field
-    Private ReadOnly Rows As List(Of Object())
     Private ReadOnly Owner As Recordset
     Private ReadOnly Index As Integer
 
-    Friend Sub New(ByVal Owner As Recordset, ByVal Rows As List(Of Object()), ByVal Index As Integer)
+    Friend Sub New(ByVal Owner As Recordset, ByVal Index As Integer)
         Me.Owner = Owner
-        Me.Rows = Rows
         Me.Index = Index
     End Sub
 
     Public ReadOnly Property Value() As Object
         Get
-            Return Rows(Owner.Position)(Index)
+            Return Owner.Rows(Owner.Position)(Index)
         End Get
     End Property
 End Class
@@ -57,9 +55,9 @@ End Class
 Public Class Fields
     Private ReadOnly Items As New List(Of Field)
 
-    Friend Sub New(ByVal Owner As Recordset, ByVal Rows As List(Of Object()), ByVal Count As Integer)
+    Friend Sub New(ByVal Owner As Recordset, ByVal Count As Integer)
         For i As Integer = 0 To Count - 1
-            Items.Add(New Field(Owner, Rows, i))
+            Items.Add(New Field(Owner, i))
         Next
     End Sub
 
@@ -81,7 +79,7 @@ End Class
 ''' executed and leaves the recordset closed.
 ''' </summary>
 Public Class Recordset
-    Private Rows As New List(Of Object())
+    Friend Rows As New List(Of Object())
     Private FieldList As Fields
     Private OpenState As ObjectStateEnum = ObjectStateEnum.adStateClosed
     Friend Position As Integer
@@ -114,7 +112,7 @@ Public Class Recordset
                     Reader.GetValues(Row)
                     Rows.Add(Row)
                 Loop
-                FieldList = New Fields(Me, Rows, Reader.FieldCount)
+                FieldList = New Fields(Me, Reader.FieldCount)
             End Using
         End Using
         Position = 0
