@@ -27,6 +27,7 @@ Public Class clsTrain
         DB = clsDB
         OpenWordList = CType(CreateWordList(Level, Card), Data())
         Direction = CType(intDirection, Short)
+        UsedWords = 0
         Return "Inizialized"
     End Function
 

@@ -110,8 +110,8 @@ Public Class frmMain
                 End Select
             Case "cmdTrain"
                 If cmbLevel.Text = "" Then Exit Sub
-                ' Only the text "0" blocks training; the label is cleared after each run and
-                ' refilled only when the level selection changes.
+                ' Only the text "0" blocks training; the label is counted when the level selection
+                ' changes and again after each run.
                 If lblWordCount.Text = "0" Then
                     MessageBox.Show("In diesem Level sind leider keine Wörter vorhanden.!", "Leer", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
@@ -189,9 +189,8 @@ Public Class frmMain
                     txtDescription.Location = New Point(12, 12)
                     txtDescription.BringToFront()
                     txtTrainingAnswer.Text = ""
-                    ' Clearing the count forces a new level selection before the count is shown
-                    ' again.
-                    lblWordCount.Text = ""
+                    ' The level is counted again, since the round moved its words.
+                    cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
                 End If
                 cmdTrainingNext.Enabled = False
                 cmdTrainingSolution.Enabled = True
@@ -205,7 +204,11 @@ Public Class frmMain
                     txtDescription.Location = New Point(12, 12)
                     txtDescription.BringToFront()
                     txtTrainingAnswer.Text = ""
-                    lblWordCount.Text = ""
+                    cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
+                    ' The next round starts with a question to answer, as after the last word.
+                    cmdTrainingNext.Enabled = False
+                    cmdTrainingSolution.Enabled = True
+                    cmdTrainingCheck.Enabled = True
                 End If
             Case "cmdTrainingSolution"
                 ' Showing the solution leaves only Next enabled, as checking an answer does.

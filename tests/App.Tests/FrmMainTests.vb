@@ -163,6 +163,43 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub SecondRoundInSessionAsksEveryWordOnce()
+        Seed("Haus,house,1", "Baum,tree,2")
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 0
+        Form.cmdTrain.PerformClick()
+        Form.txtTrainingAnswer.Text = "house"
+        Form.cmdTrainingCheck.PerformClick()
+        Answer(DialogResult.OK)
+        Form.cmdTrainingNext.PerformClick()
+        Form.cmbLevel.SelectedIndex = 1
+        Form.cmdTrain.PerformClick()
+        Assert.Equal("1 / 2", Form.lblWords.Text)
+        Form.cmdTrainingSolution.PerformClick()
+        Form.cmdTrainingNext.PerformClick()
+        Assert.Equal("2 / 2", Form.lblWords.Text)
+        Form.cmdTrainingSolution.PerformClick()
+        Answer(DialogResult.OK)
+        Form.cmdTrainingNext.PerformClick()
+        Assert.Equal({"Abgeschlossen", "Abgeschlossen"}, Captions)
+    End Sub
+
+    <Fact>
+    Public Sub TrainAgainOnEmptiedLevelSaysEmpty()
+        Seed("Haus,house,1")
+        OpenDeck()
+        Form.cmbLevel.SelectedIndex = 0
+        Form.cmdTrain.PerformClick()
+        Form.txtTrainingAnswer.Text = "house"
+        Form.cmdTrainingCheck.PerformClick()
+        Answer(DialogResult.OK)
+        Form.cmdTrainingNext.PerformClick()
+        Answer(DialogResult.OK)
+        Form.cmdTrain.PerformClick()
+        Assert.Equal({"Abgeschlossen", "Leer"}, Captions)
+    End Sub
+
+    <Fact>
     Public Sub CancelTrainingAfterConfirmation()
         Seed("Haus,house,1", "Baum,tree,1")
         OpenDeck()
@@ -177,6 +214,8 @@ Public Class FrmMainTests
         Form.cmdTrainingExit.PerformClick()
         Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
         Assert.Equal("3", DB.GetData("select sum(LEVEL_W) from DATA"))
+        Form.cmdTrain.PerformClick()
+        Assert.True(Form.cmdTrainingCheck.Enabled And Form.cmdTrainingSolution.Enabled)
     End Sub
 
     <Fact>
