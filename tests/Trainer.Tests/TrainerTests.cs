@@ -207,6 +207,22 @@ public class TrainerTests : UI
     }
 
     [Fact]
+    public void QuizWithNoDueWordShowsEndScreen()
+    {
+        var form = Start(("house", "Haus", 0, 0));
+        Find<ListBox>(form, "startViewLanguageListBox").SelectedIndex = 0;
+        Click(form, "startViewStartButton");
+        Find<RichTextBox>(Open<WordSessionForm>(), "wordSessionTextbox2").Text = "Haus";
+        Click(Open<WordSessionForm>(), "wordSessionCheckButton");
+        Click(Open<WordSessionForm>(), "wordSessionDoneButton");
+        Click(form, "startViewStartButton");
+        var quiz = Open<WordSessionForm>();
+        Assert.True(Find<Label>(quiz, "wordSessionLabel4").Visible);
+        Click(quiz, "wordSessionDoneButton");
+        Assert.True(form.Visible);
+    }
+
+    [Fact]
     public void BackupCopiesDatabaseToChosenFile()
     {
         var form = Start();

@@ -34,12 +34,12 @@ namespace VokabelTrainer.Forms
             // depend on the direction.
             _originLanguage = SqliteDataAccess.GetOriginLanguage();
             GetWordList();
-            LoadNextWord();
 
             wordSessionLabel2.Text = _originToForeign ? _originLanguage.LangName : _language.LangName;
             wordSessionLabel3.Text = _originToForeign ? _language.LangName : _originLanguage.LangName;
             wordSessionDoneButton.Hide();
             wordSessionLabel4.Hide();
+            LoadNextWord();
         }
 
         // Prüft die Eingabe des Benutzers auf korrektheit
