@@ -439,9 +439,9 @@ namespace SmartDeviceApplication1
 								MessageBox.Show(i + " " + satz.Length);
 							}
 							tmp = i + auswahl.Length;
-							// Skips past the match; together with the loop's i++ the scan resumes
-							// one char after the match end.
-							i = i + auswahl.Length;
+							// Skips the rest of the match; the loop's i++ then resumes the scan
+							// right at the match end (an empty selection steps on by one).
+							i = i + Math.Max(auswahl.Length - 1, 0);
 						}
 					}
 					ausgabe += satz.Substring(tmp);
@@ -487,7 +487,7 @@ namespace SmartDeviceApplication1
 						{
 							ausgabe += satz.Substring(tmp,i-tmp) + zeilenSeparator;
 							tmp = i + auswahl.Length;
-							i = i + auswahl.Length;
+							i = i + Math.Max(auswahl.Length - 1, 0);
 						}
 					}
 					ausgabe += satz.Substring(tmp);

@@ -202,21 +202,21 @@ public class HandheldTests : UI
     [Fact]
     public void EditorReplacesEverySelectedAfterQuestion()
     {
-        var editor = Edit("Hund,dog,");
+        var editor = Edit("Hund,,dog,");
         var text = Get<TextBox>(editor, "textBox1");
         Get<CheckBox>(editor, "allCheckBox").Checked = true;
         text.Select(4, 1);
         Answer(null, DialogResult.No);
         Get<Button>(editor, "separatorButton").PerformClick();
-        Assert.Equal("Hund,dog,", text.Text);
+        Assert.Equal("Hund,,dog,", text.Text);
         text.Select(4, 1);
         Answer(null, DialogResult.Yes);
         Get<Button>(editor, "separatorButton").PerformClick();
-        Assert.Equal("Hund;dog;", text.Text);
+        Assert.Equal("Hund;;dog;", text.Text);
         text.Select(4, 1);
         Answer(null, DialogResult.Yes);
         Get<Button>(editor, "zeilenSeparatorButton").PerformClick();
-        Assert.Equal("Hund#dog#", text.Text);
+        Assert.Equal("Hund##dog#", text.Text);
         Assert.Equal(new[] { "ACHTUNG!", "ACHTUNG!", "ACHTUNG!" }, Captions);
     }
 
