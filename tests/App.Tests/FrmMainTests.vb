@@ -162,9 +162,8 @@ Public Class FrmMainTests
         Assert.Equal("1", DB.GetData("select LEVEL_W from DATA where DATA_A='" & Second & "'"))
     End Sub
 
-    <Fact>
-    Public Sub SecondRoundInSessionAsksEveryWordOnce()
-        Seed("Haus,house,1", "Baum,tree,2")
+    ''' <summary>Opens the deck and trains level 1, which holds only "Haus", with the right answer to the end.</summary>
+    Private Sub TrainHausRightToTheEnd()
         OpenDeck()
         Form.cmbLevel.SelectedIndex = 0
         Form.cmdTrain.PerformClick()
@@ -172,6 +171,12 @@ Public Class FrmMainTests
         Form.cmdTrainingCheck.PerformClick()
         Answer(DialogResult.OK)
         Form.cmdTrainingNext.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SecondRoundInSessionAsksEveryWordOnce()
+        Seed("Haus,house,1", "Baum,tree,2")
+        TrainHausRightToTheEnd()
         Form.cmbLevel.SelectedIndex = 1
         Form.cmdTrain.PerformClick()
         Assert.Equal("1 / 2", Form.lblWords.Text)
@@ -187,13 +192,7 @@ Public Class FrmMainTests
     <Fact>
     Public Sub TrainAgainOnEmptiedLevelSaysEmpty()
         Seed("Haus,house,1")
-        OpenDeck()
-        Form.cmbLevel.SelectedIndex = 0
-        Form.cmdTrain.PerformClick()
-        Form.txtTrainingAnswer.Text = "house"
-        Form.cmdTrainingCheck.PerformClick()
-        Answer(DialogResult.OK)
-        Form.cmdTrainingNext.PerformClick()
+        TrainHausRightToTheEnd()
         Answer(DialogResult.OK)
         Form.cmdTrain.PerformClick()
         Assert.Equal({"Abgeschlossen", "Leer"}, Captions)
