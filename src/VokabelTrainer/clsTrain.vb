@@ -148,22 +148,22 @@ Public Class clsTrain
     End Sub
 
     Private Function CreateWordList(ByVal Level As Integer, ByVal Card As Integer) As Array
-        Dim ReadData() As String
-        Dim DataList As String
         Dim TempCol As New Collection
-        Dim TempData() As Data
+        Dim TempData(-1) As Data
         Dim x As Integer
 
-        ' Only words of one card box at one level are loaded.
-        DataList = DB.GetData("select ID,DATA_A,DATA_B,LEVEL_W from DATA where KARTEI_ID=" & CType(Card, String) & " and LEVEL_w=" & CType(Level, String))
-        ' The field order ID, DATA_A, DATA_B, LEVEL_W must match the select list above.
-        ReadData = DataList.Split(CType(";", Char))
-        For x = 0 To ReadData.GetUpperBound(0)
+        ' Only words of one card box at one level are loaded; a level without words gives an
+        ' empty list.
+        DB.SetData("select ID,DATA_A,DATA_B,LEVEL_W from DATA where KARTEI_ID=" & CType(Card, String) & " and LEVEL_w=" & CType(Level, String))
+        ' The field order ID, DATA_A, DATA_B, LEVEL_W must match the select list above. The fields
+        ' are read from the recordset, so a comma or semicolon inside a word stays part of it.
+        For x = 0 To DB.recSet.RecordCount - 1
             ReDim Preserve TempData(x)
-            TempData(x).ID = CType(ReadData(x).Split(CType(",", Char))(0), Integer)
-            TempData(x).DataA = ReadData(x).Split(CType(",", Char))(1)
-            TempData(x).DataB = ReadData(x).Split(CType(",", Char))(2)
-            TempData(x).Level = CType(ReadData(x).Split(CType(",", Char))(3), Integer)
+            TempData(x).ID = CType(DB.recSet.Fields(0).Value, Integer)
+            TempData(x).DataA = CType(DB.recSet.Fields(1).Value, String)
+            TempData(x).DataB = CType(DB.recSet.Fields(2).Value, String)
+            TempData(x).Level = CType(DB.recSet.Fields(3).Value, Integer)
+            DB.recSet.MoveNext()
         Next
         Return TempData
     End Function

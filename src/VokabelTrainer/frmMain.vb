@@ -110,8 +110,9 @@ Public Class frmMain
                 End Select
             Case "cmdTrain"
                 If cmbLevel.Text = "" Then Exit Sub
-                ' Only the text "0" blocks training; the label is counted when the level selection
-                ' changes and again after each run.
+                ' Only the text "0" blocks training; the label is counted again here, since words
+                ' may have been added or removed since the level was selected.
+                cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
                 If lblWordCount.Text = "0" Then
                     MessageBox.Show("In diesem Level sind leider keine Wörter vorhanden.!", "Leer", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
@@ -189,6 +190,7 @@ Public Class frmMain
                     txtDescription.Location = New Point(12, 12)
                     txtDescription.BringToFront()
                     txtTrainingAnswer.Text = ""
+                    txtTrainingAnswer.ForeColor = Color.Black
                     ' The level is counted again, since the round moved its words.
                     cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
                 End If
@@ -204,6 +206,7 @@ Public Class frmMain
                     txtDescription.Location = New Point(12, 12)
                     txtDescription.BringToFront()
                     txtTrainingAnswer.Text = ""
+                    txtTrainingAnswer.ForeColor = Color.Black
                     cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
                     ' The next round starts with a question to answer, as after the last word.
                     cmdTrainingNext.Enabled = False
@@ -370,13 +373,17 @@ Public Class frmMain
         Dim StringArray() As String
         ' File number 1 is fixed, so only one list can be read at a time.
         FileOpen(1, Path, OpenMode.Input, OpenAccess.Read)
-        Do While EOF(1) = False
-            ' Each line must hold question and answer separated by ";"; fields after the second
-            ' are ignored.
-            StringArray = LineInput(1).Split(";")
-            DB.SetData("insert into DATA (KARTEI_ID,DATA_A,DATA_B,LEVEL_W) values (" & CStr(OpenCard) & ",'" & Replace(StringArray(0), "'", "''") & "','" & Replace(StringArray(1), "'", "''") & "',1)")
-        Loop
-        FileClose(1)
+        Try
+            Do While EOF(1) = False
+                ' Each line must hold question and answer separated by ";"; fields after the second
+                ' are ignored, and a line without ";", such as an empty one, is skipped.
+                StringArray = LineInput(1).Split(";")
+                If StringArray.GetUpperBound(0) > 0 Then DB.SetData("insert into DATA (KARTEI_ID,DATA_A,DATA_B,LEVEL_W) values (" & CStr(OpenCard) & ",'" & Replace(StringArray(0), "'", "''") & "','" & Replace(StringArray(1), "'", "''") & "',1)")
+            Loop
+        Finally
+            ' Closed on an error too, so the fixed file number is free for the next list.
+            FileClose(1)
+        End Try
     End Sub
 
     Private Sub ButtonClickRemoveWords(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveWordsRemove.Click, cmdRemoveWordsCancle.Click

@@ -61,5 +61,6 @@ Public Class ClsTrainTests
         Dim Asked As New HashSet(Of String) From {Ask(Trainer)(0), Ask(Trainer)(0)}
         Assert.Equal(2, Asked.Count)
         Assert.Equal("END", Ask(Trainer)(0))
+        Assert.Equal("END", Ask(Train(2, 0))(0))
     End Sub
 End Class

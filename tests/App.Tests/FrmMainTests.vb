@@ -68,18 +68,25 @@ Public Class FrmMainTests
         Form.cmdAddWordsAdd.PerformClick()
         Assert.Equal("", Words())
 
-        Form.txtAddWordsAnswer.Text = "house"
+        Form.txtAddWordsQuestion.Text = "Haus; Gebäude"
+        Form.txtAddWordsAnswer.Text = "house, building"
         Answer(DialogResult.OK)
         Form.cmdAddWordsAdd.PerformClick()
-        Assert.Equal("Haus,house,1", Words())
+        Assert.Equal("Haus; Gebäude,house, building,1", Words())
         Assert.False(Form.pnlAddWord.Visible)
         Assert.Equal({"Fehler", ""}, Captions)
+        ' A word holding a comma or semicolon is trained whole.
+        Form.cmbLevel.SelectedIndex = 0
+        Form.cmdTrain.PerformClick()
+        Assert.Equal("Haus; Gebäude", Form.lblTrainingQuestion.Text)
+        Form.cmdTrainingSolution.PerformClick()
+        Assert.Equal("house, building", Form.txtTrainingAnswer.Text)
     End Sub
 
     <Fact>
     Public Sub ImportWordList()
         Dim List As String = Path.GetTempFileName() & ".txt"
-        File.WriteAllText(List, "Haus;house" & vbCrLf & "Baum;tree" & vbCrLf)
+        File.WriteAllText(List, "Haus;house" & vbCrLf & vbCrLf & "Baum;tree" & vbCrLf & "Berg" & vbCrLf)
         Seed()
         OpenDeck(0)
         Form.rdbList.Checked = True
@@ -196,6 +203,15 @@ Public Class FrmMainTests
         Answer(DialogResult.OK)
         Form.cmdTrain.PerformClick()
         Assert.Equal({"Abgeschlossen", "Leer"}, Captions)
+        ' A level emptied by removing its words while it is selected says so too.
+        Form.cmbLevel.SelectedIndex = 1
+        Form.cmbWords.SelectedIndex = 2
+        Form.cmdNewWords.PerformClick()
+        Form.clbRemoveWordsList.SetItemChecked(0, True)
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.OK)
+        Form.cmdRemoveWordsRemove.PerformClick()
+        Form.cmdTrain.PerformClick()
+        Assert.Equal({"Abgeschlossen", "Leer", "Löschen", "Löschen", "Leer"}, Captions)
     End Sub
 
     <Fact>
@@ -215,6 +231,7 @@ Public Class FrmMainTests
         Assert.Equal("3", DB.GetData("select sum(LEVEL_W) from DATA"))
         Form.cmdTrain.PerformClick()
         Assert.True(Form.cmdTrainingCheck.Enabled And Form.cmdTrainingSolution.Enabled)
+        Assert.Equal(Drawing.Color.Black, Form.txtTrainingAnswer.ForeColor)
     End Sub
 
     <Fact>
