@@ -38,7 +38,8 @@ namespace VokabelTrainer
         public static void NewWord(WordModel word)
         {
             // The "/" in this format becomes the current culture's date separator, so the stored
-            // text depends on the machine's culture settings.
+            // text depends on the machine's culture settings; WordModel parses it back in the same
+            // format.
             string date = DateTime.Today.ToString("dd/MM/yyyy");
             using (IDbConnection conn = new SQLiteConnection(LoadConnectionString()))
             {
@@ -113,9 +114,9 @@ namespace VokabelTrainer
             int isOriginLang = (newLang.IsOriginLang) ? 1 : 0;
             using (IDbConnection conn = new SQLiteConnection(LoadConnectionString()))
             {
-                // Words rows are not touched here, so words stored under oldLang keep that old
-                // code.
+                // Words stored under oldLang move to the new code with their language.
                 conn.Execute("update Languages set language = @language, langName = @langName, isOriginLang = @isOriginLang where language = @oldLang", new { language = newLang.Language, langName = newLang.LangName, isOriginLang, oldLang });
+                conn.Execute("update Words set language = @language where language = @oldLang", new { language = newLang.Language, oldLang });
             }
         }
 

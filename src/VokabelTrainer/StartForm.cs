@@ -238,15 +238,15 @@ namespace VokabelTrainer
             {
                 if (dialogResult == DialogResult.OK && saveFileDialog1.FileName != "")
                 {
-                    // The relative path resolves against the process working directory. File.Copy
-                    // does not overwrite, so picking an existing file throws. That exception is
-                    // caught below and only written to the console, so the user sees no message.
-                    System.IO.File.Copy("./VokabelTrainerDB.db", saveFileDialog1.FileName);
+                    // The relative path resolves against the process working directory. An
+                    // existing file is replaced, as the dialog has asked; a copy that fails is
+                    // reported below.
+                    System.IO.File.Copy("./VokabelTrainerDB.db", saveFileDialog1.FileName, true);
                 }
             }
             catch (Exception ex)
             {
-                Console.WriteLine("Could not save Backup file: " + ex);
+                MessageBox.Show("Could not save Backup file: " + ex.Message);
             }
         }
 

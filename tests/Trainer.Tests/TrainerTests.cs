@@ -230,6 +230,18 @@ public class TrainerTests : UI
         Answer(backup, DialogResult.OK);
         Click(form, "startViewBackupButton");
         Assert.Equal(File.ReadAllBytes("VokabelTrainerDB.db"), File.ReadAllBytes(backup));
+
+        // A file that is there already is replaced once the dialog's question is answered.
+        File.WriteAllText(backup, "alt");
+        Answer(backup, DialogResult.OK, DialogResult.Yes, DialogResult.OK);
+        Click(form, "startViewBackupButton");
+        Assert.Equal(File.ReadAllBytes("VokabelTrainerDB.db"), File.ReadAllBytes(backup));
+
+        // A copy that fails is reported.
+        File.Move("VokabelTrainerDB.db", "weg.db");
+        Answer(Path.Combine(_folder, "neu.db"), DialogResult.OK, DialogResult.OK);
+        Click(form, "startViewBackupButton");
+        Assert.Equal(5, Captions.Count);
     }
 
     [Fact]
@@ -237,5 +249,18 @@ public class TrainerTests : UI
     {
         double Due(int level, int daysAgo) => new WordModel { Level = level, LastSession = Day(daysAgo) }.GetTimeTillDue();
         Assert.Equal(new double[] { 0, 3, 6, 30, -10, 0 }, new[] { Due(0, 9), Due(1, 0), Due(2, 4), Due(3, 0), Due(4, 100), Due(5, 9) });
+
+        // A day above 12 is read back day-first under a month-first culture too.
+        var culture = System.Threading.Thread.CurrentThread.CurrentCulture;
+        System.Threading.Thread.CurrentThread.CurrentCulture = new System.Globalization.CultureInfo("en-US");
+        try
+        {
+            var day = new DateTime(DateTime.Today.Year - 1, 1, 13);
+            Assert.Equal((day - DateTime.Today).TotalDays + 3, new WordModel { Level = 1, LastSession = day.ToString("dd/MM/yyyy") }.GetTimeTillDue());
+        }
+        finally
+        {
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture;
+        }
     }
 }

@@ -22,7 +22,7 @@ public abstract class UI : IDisposable
     /// <summary>
     /// Answers the next modal windows that open, one result each: a message box is closed with the
     /// result; a file dialog gets fileName typed into its name box and is accepted, again on each tick
-    /// until it has closed.
+    /// until it has closed; a message box that a file dialog brings is closed with the next result.
     /// </summary>
     protected void Answer(string fileName, params DialogResult[] results)
     {
@@ -46,7 +46,7 @@ public abstract class UI : IDisposable
                 result = queue.Dequeue();
                 answered = window;
             }
-            if (fileName == null)
+            if (fileName == null || !window.Controls.OfType<ComboBox>().Any())
             {
                 window.DialogResult = result;
                 return;

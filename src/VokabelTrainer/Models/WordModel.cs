@@ -38,7 +38,8 @@ namespace VokabelTrainer.Models
 
         private DateTime ParseDateTime()
         {
-            return Convert.ToDateTime(LastSession);
+            // Read back in the day-first format SqliteDataAccess writes it in.
+            return DateTime.ParseExact(LastSession, "dd/MM/yyyy", null);
         }
     }
 }
