@@ -61,11 +61,10 @@ namespace SmartDeviceApplication1
 					while (textfile.Peek() >= 0 && (lg < 64002)) 
 					{
 						line = new char[10000];
-						lg += textfile.Read(line, 0, line.Length);
-						// The whole 10000-char buffer becomes a string even when Read returned
-						// fewer chars, so unfilled slots are appended as '\0' characters; lg, not
-						// inhalt.Length, holds the real count.
-						string a = new string(line);
+						int gelesen = textfile.Read(line, 0, line.Length);
+						lg += gelesen;
+						// Only the chars that Read returned become text.
+						string a = new string(line, 0, gelesen);
 						inhalt += a;
 					}
 					textfile.Close();
@@ -90,6 +89,8 @@ namespace SmartDeviceApplication1
 			} 
 			else
 				dateiLabel.Text = "Neue Datei";
+			// Loading counts as the first change, also where no text was loaded.
+			veraenderung = 1;
 		}
 		/// <summary>
 		/// Clean up any resources being used.
@@ -277,8 +278,8 @@ namespace SmartDeviceApplication1
 
 		private void textBox1_TextChanged(object sender, System.EventArgs e)
 		{
-			// The first TextChanged comes from loading the file into textBox1 in the constructor,
-			// so only a count above 1 marks the text as edited with "* ".
+			// The constructor counts loading the file as the first change, so only a count above 1
+			// marks the text as edited with "* ".
 			veraenderung++;
 			label1.ForeColor = Color.Black;
 			label1.Text = textBox1.Text.Length + "/64000, noch " + (64000 - textBox1.Text.Length) + " Zeichen";
@@ -315,11 +316,21 @@ namespace SmartDeviceApplication1
 			}
 			if (!dateiname.Equals(""))
 			{
-				Cursor currentCursor = Cursors.WaitCursor;
-				StreamWriter datei = new StreamWriter(dateiname);
-				datei.Write(textBox1.Text);
-				datei.Flush();
-				datei.Close();
+				Cursor.Current = Cursors.WaitCursor;
+				try
+				{
+					StreamWriter datei = new StreamWriter(dateiname);
+					datei.Write(textBox1.Text);
+					datei.Flush();
+					datei.Close();
+				}
+				catch (Exception ex)
+				{
+					// The editor stays open with the text when the file can't be written.
+					Cursor.Current = Cursors.Default;
+					MessageBox.Show("Fehler beim Speichern der Datei\r\n" + ex.Message);
+					return;
+				}
 				Cursor.Current = Cursors.Default;
 				c.Visible=true;
 				this.Dispose();
@@ -344,11 +355,20 @@ namespace SmartDeviceApplication1
 			}
 			if (!newFile.Equals("") && !newFile.Equals(dateiname))
 			{
-				Cursor currentCursor = Cursors.WaitCursor;
-				StreamWriter datei = new StreamWriter(newFile);
-				datei.Write(textBox1.Text);
-				datei.Flush();
-				datei.Close();
+				Cursor.Current = Cursors.WaitCursor;
+				try
+				{
+					StreamWriter datei = new StreamWriter(newFile);
+					datei.Write(textBox1.Text);
+					datei.Flush();
+					datei.Close();
+				}
+				catch (Exception ex)
+				{
+					Cursor.Current = Cursors.Default;
+					MessageBox.Show("Fehler beim Speichern der Datei\r\n" + ex.Message);
+					return;
+				}
 				Cursor.Current = Cursors.WaitCursor;
 				Cursor.Current = Cursors.Default;
 				c.Visible=true;
@@ -425,8 +445,9 @@ namespace SmartDeviceApplication1
 					int tmp = 0;
 					// Replaces every match of the selection with the separator, left to right and
 					// without overlap. Example: text "a;b;c", selection ";", gives "a" + sep + "b"
-					// + sep + "c". The loop runs up to the last position a match can start at.
-					for (int i = 0; i <= satz.Length-auswahl.Length; i++) 
+					// + sep + "c". The loop runs up to the last position a match can start at; an
+					// empty selection matches nothing.
+					for (int i = 0; auswahl.Length > 0 && i <= satz.Length-auswahl.Length; i++) 
 					{
 						if (satz.Substring(i,auswahl.Length).Equals(auswahl)) 
 						{
@@ -440,8 +461,8 @@ namespace SmartDeviceApplication1
 							}
 							tmp = i + auswahl.Length;
 							// Skips the rest of the match; the loop's i++ then resumes the scan
-							// right at the match end (an empty selection steps on by one).
-							i = i + Math.Max(auswahl.Length - 1, 0);
+							// right at the match end.
+							i = i + auswahl.Length - 1;
 						}
 					}
 					ausgabe += satz.Substring(tmp);
@@ -451,14 +472,12 @@ namespace SmartDeviceApplication1
 			else 
 			{
 				textBox1.Focus();
-				// Inserts the separator at the caret. SelectionStart is moved by 1, which puts the
-				// caret right after a one-char separator; a longer separator leaves the caret
-				// inside it.
+				// Inserts the separator at the caret and puts the caret right after it.
 				int auswahl = textBox1.SelectionStart;
 				string anfang = textBox1.Text.Substring(0,auswahl);
 				string ende = textBox1.Text.Substring(auswahl);
 				textBox1.Text = anfang + separator + ende;
-				textBox1.SelectionStart = auswahl+1;
+				textBox1.SelectionStart = auswahl+separator.Length;
 			}
 		}
 
@@ -481,13 +500,13 @@ namespace SmartDeviceApplication1
 					string ausgabe = "";
 					int tmp = 0;
 					// Same replace-all walk as in separatorButton_Click, using the line separator.
-					for (int i = 0; i <= satz.Length-auswahl.Length; i++) 
+					for (int i = 0; auswahl.Length > 0 && i <= satz.Length-auswahl.Length; i++) 
 					{
 						if (satz.Substring(i,auswahl.Length).Equals(auswahl)) 
 						{
 							ausgabe += satz.Substring(tmp,i-tmp) + zeilenSeparator;
 							tmp = i + auswahl.Length;
-							i = i + Math.Max(auswahl.Length - 1, 0);
+							i = i + auswahl.Length - 1;
 						}
 					}
 					ausgabe += satz.Substring(tmp);
@@ -501,7 +520,7 @@ namespace SmartDeviceApplication1
 				string anfang = textBox1.Text.Substring(0,auswahl);
 				string ende = textBox1.Text.Substring(auswahl);
 				textBox1.Text = anfang + zeilenSeparator + ende;
-				textBox1.SelectionStart = auswahl+1;
+				textBox1.SelectionStart = auswahl+zeilenSeparator.Length;
 			}
 		}
 	}

@@ -217,7 +217,11 @@ public class HandheldTests : UI
         Answer(null, DialogResult.Yes);
         Get<Button>(editor, "zeilenSeparatorButton").PerformClick();
         Assert.Equal("Hund##dog#", text.Text);
-        Assert.Equal(new[] { "ACHTUNG!", "ACHTUNG!", "ACHTUNG!" }, Captions);
+        text.Select(0, 0);
+        Answer(null, DialogResult.Yes);
+        Get<Button>(editor, "separatorButton").PerformClick();
+        Assert.Equal("Hund##dog#", text.Text);
+        Assert.Equal(new[] { "ACHTUNG!", "ACHTUNG!", "ACHTUNG!", "ACHTUNG!" }, Captions);
     }
 
     [Fact]
@@ -259,6 +263,16 @@ public class HandheldTests : UI
         Get<Button>(editor, "saveButton").PerformClick();
         Assert.True(editor.IsDisposed);
         Assert.Equal("Katze;cat", File.ReadAllText(_file));
+
+        // A save that fails is reported and the editor stays open with the text.
+        editor = Edit("Hund;dog");
+        File.Delete(_file);
+        Directory.CreateDirectory(_file);
+        Answer(null, DialogResult.OK);
+        Get<Button>(editor, "saveButton").PerformClick();
+        Directory.Delete(_file);
+        Assert.False(editor.IsDisposed);
+        Assert.Equal(2, Captions.Count);
     }
 
     [Fact]

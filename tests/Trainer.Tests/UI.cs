@@ -45,6 +45,8 @@ public abstract class UI : IDisposable
                 Captions.Add(window.Text);
                 result = queue.Dequeue();
                 answered = window;
+                // A file dialog shows the same window each time: once hidden, it is new again.
+                window.VisibleChanged += (s, a) => { if (!((Form)s).Visible) answered = null; };
             }
             if (fileName == null || !window.Controls.OfType<ComboBox>().Any())
             {
@@ -54,7 +56,8 @@ public abstract class UI : IDisposable
             // A file dialog shown for the first time takes a while before it accepts a name.
             if (++ticks < 10) return;
             window.Controls.OfType<ComboBox>().Last(box => box.GetType() == typeof(ComboBox)).Text = fileName;
-            ((Button)window.AcceptButton).PerformClick();
+            // Clicked after this tick, so that a question the click brings is answered by the next one.
+            window.BeginInvoke(new Action(((Button)window.AcceptButton).PerformClick));
         };
         clock.Start();
     }
