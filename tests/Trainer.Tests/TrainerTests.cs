@@ -233,7 +233,7 @@ public class TrainerTests : UI
 
         // A file that is there already is replaced once the dialog's question is answered.
         File.WriteAllText(backup, "alt");
-        Answer(backup, DialogResult.OK, DialogResult.Yes);
+        Answer(backup, DialogResult.OK, DialogResult.OK);
         Click(form, "startViewBackupButton");
         Assert.Equal(File.ReadAllBytes("VokabelTrainerDB.db"), File.ReadAllBytes(backup));
 
