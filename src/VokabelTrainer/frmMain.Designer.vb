@@ -33,12 +33,12 @@ Partial Class frmMain
         Me.lblDescriptionMain = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox
+        Me.cmbCards = New System.Windows.Forms.ComboBox
         Me.cmdEnd = New System.Windows.Forms.Button
         Me.cmdDelete = New System.Windows.Forms.Button
         Me.cmdOpen = New System.Windows.Forms.Button
         Me.cmdNew = New System.Windows.Forms.Button
-        Me.txtDescription = New System.Windows.Forms.Panel
+        Me.pnlCardMenu = New System.Windows.Forms.Panel
         Me.pnlCardConfig = New System.Windows.Forms.Panel
         Me.cmdCardConfigSave = New System.Windows.Forms.Button
         Me.cmdCardConfigCancle = New System.Windows.Forms.Button
@@ -118,7 +118,7 @@ Partial Class frmMain
         Me.pnlMainMenu.SuspendLayout()
         Me.pnlNewCard.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
-        Me.txtDescription.SuspendLayout()
+        Me.pnlCardMenu.SuspendLayout()
         Me.pnlCardConfig.SuspendLayout()
         Me.GroupBox5.SuspendLayout()
         Me.pnlChangeWords.SuspendLayout()
@@ -138,7 +138,7 @@ Partial Class frmMain
         Me.pnlMainMenu.Controls.Add(Me.GroupBox1)
         Me.pnlMainMenu.Controls.Add(Me.Label2)
         Me.pnlMainMenu.Controls.Add(Me.Label1)
-        Me.pnlMainMenu.Controls.Add(Me.ComboBox1)
+        Me.pnlMainMenu.Controls.Add(Me.cmbCards)
         Me.pnlMainMenu.Controls.Add(Me.cmdEnd)
         Me.pnlMainMenu.Controls.Add(Me.cmdDelete)
         Me.pnlMainMenu.Controls.Add(Me.cmdOpen)
@@ -286,14 +286,14 @@ Partial Class frmMain
         Me.Label1.TabIndex = 5
         Me.Label1.Text = "Kartei :"
         '
-        'ComboBox1
+        'cmbCards
         '
-        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox1.Font = New System.Drawing.Font("Calibri", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ComboBox1.Location = New System.Drawing.Point(130, 133)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(181, 21)
-        Me.ComboBox1.TabIndex = 4
+        Me.cmbCards.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCards.Font = New System.Drawing.Font("Calibri", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbCards.Location = New System.Drawing.Point(130, 133)
+        Me.cmbCards.Name = "cmbCards"
+        Me.cmbCards.Size = New System.Drawing.Size(181, 21)
+        Me.cmbCards.TabIndex = 4
         '
         'cmdEnd
         '
@@ -333,31 +333,31 @@ Partial Class frmMain
         Me.cmdNew.TabIndex = 1
         Me.cmdNew.Text = "Neue kartei"
         '
-        'txtDescription
+        'pnlCardMenu
         '
-        Me.txtDescription.BackColor = System.Drawing.Color.Transparent
-        Me.txtDescription.Controls.Add(Me.pnlCardConfig)
-        Me.txtDescription.Controls.Add(Me.pnlChangeWords)
-        Me.txtDescription.Controls.Add(Me.pnlRemoveWords)
-        Me.txtDescription.Controls.Add(Me.pnlAddWord)
-        Me.txtDescription.Controls.Add(Me.Label12)
-        Me.txtDescription.Controls.Add(Me.lblWordCount)
-        Me.txtDescription.Controls.Add(Me.Label7)
-        Me.txtDescription.Controls.Add(Me.Label6)
-        Me.txtDescription.Controls.Add(Me.cmbWords)
-        Me.txtDescription.Controls.Add(Me.Label4)
-        Me.txtDescription.Controls.Add(Me.cmbLevel)
-        Me.txtDescription.Controls.Add(Me.Label3)
-        Me.txtDescription.Controls.Add(Me.GroupBox2)
-        Me.txtDescription.Controls.Add(Me.lblKarteiName)
-        Me.txtDescription.Controls.Add(Me.cmdExit)
-        Me.txtDescription.Controls.Add(Me.cmdNewWords)
-        Me.txtDescription.Controls.Add(Me.cmdConfig)
-        Me.txtDescription.Controls.Add(Me.cmdTrain)
-        Me.txtDescription.Location = New System.Drawing.Point(520, 12)
-        Me.txtDescription.Name = "txtDescription"
-        Me.txtDescription.Size = New System.Drawing.Size(480, 432)
-        Me.txtDescription.TabIndex = 1
+        Me.pnlCardMenu.BackColor = System.Drawing.Color.Transparent
+        Me.pnlCardMenu.Controls.Add(Me.pnlCardConfig)
+        Me.pnlCardMenu.Controls.Add(Me.pnlChangeWords)
+        Me.pnlCardMenu.Controls.Add(Me.pnlRemoveWords)
+        Me.pnlCardMenu.Controls.Add(Me.pnlAddWord)
+        Me.pnlCardMenu.Controls.Add(Me.Label12)
+        Me.pnlCardMenu.Controls.Add(Me.lblWordCount)
+        Me.pnlCardMenu.Controls.Add(Me.Label7)
+        Me.pnlCardMenu.Controls.Add(Me.Label6)
+        Me.pnlCardMenu.Controls.Add(Me.cmbWords)
+        Me.pnlCardMenu.Controls.Add(Me.Label4)
+        Me.pnlCardMenu.Controls.Add(Me.cmbLevel)
+        Me.pnlCardMenu.Controls.Add(Me.Label3)
+        Me.pnlCardMenu.Controls.Add(Me.GroupBox2)
+        Me.pnlCardMenu.Controls.Add(Me.lblKarteiName)
+        Me.pnlCardMenu.Controls.Add(Me.cmdExit)
+        Me.pnlCardMenu.Controls.Add(Me.cmdNewWords)
+        Me.pnlCardMenu.Controls.Add(Me.cmdConfig)
+        Me.pnlCardMenu.Controls.Add(Me.cmdTrain)
+        Me.pnlCardMenu.Location = New System.Drawing.Point(520, 12)
+        Me.pnlCardMenu.Name = "pnlCardMenu"
+        Me.pnlCardMenu.Size = New System.Drawing.Size(480, 432)
+        Me.pnlCardMenu.TabIndex = 1
         '
         'pnlCardConfig
         '
@@ -1171,7 +1171,7 @@ Partial Class frmMain
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.ClientSize = New System.Drawing.Size(503, 455)
         Me.Controls.Add(Me.pnlMainMenu)
-        Me.Controls.Add(Me.txtDescription)
+        Me.Controls.Add(Me.pnlCardMenu)
         Me.Controls.Add(Me.pnlTrainingMenu)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -1183,8 +1183,8 @@ Partial Class frmMain
         Me.pnlNewCard.ResumeLayout(False)
         Me.pnlNewCard.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
-        Me.txtDescription.ResumeLayout(False)
-        Me.txtDescription.PerformLayout()
+        Me.pnlCardMenu.ResumeLayout(False)
+        Me.pnlCardMenu.PerformLayout()
         Me.pnlCardConfig.ResumeLayout(False)
         Me.pnlCardConfig.PerformLayout()
         Me.GroupBox5.ResumeLayout(False)
@@ -1208,7 +1208,7 @@ Partial Class frmMain
     Friend WithEvents cmdNew As System.Windows.Forms.Button
     Friend WithEvents cmdDelete As System.Windows.Forms.Button
     Friend WithEvents cmdEnd As System.Windows.Forms.Button
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbCards As System.Windows.Forms.ComboBox
     Friend WithEvents cmdTrain As System.Windows.Forms.Button
     Friend WithEvents cmdConfig As System.Windows.Forms.Button
     Friend WithEvents cmdNewWords As System.Windows.Forms.Button
@@ -1298,7 +1298,7 @@ Partial Class frmMain
     Friend WithEvents cmbCardConfig3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtDescription As System.Windows.Forms.Panel
+    Friend WithEvents pnlCardMenu As System.Windows.Forms.Panel
 
 End Class
 End Namespace

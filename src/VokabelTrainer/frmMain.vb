@@ -28,30 +28,30 @@ Public Class frmMain
             Case "cmdEnd"
                 End
             Case "cmdOpen" 'Im Falle das eine Kartei geöffnet werden soll
-                If ComboBox1.Text <> "" Then
+                If cmbCards.Text <> "" Then
                     ' Each page sits at x=520, outside the 503-pixel-wide client area, until it is
                     ' moved to (12,12) and brought to the front.
-                    txtDescription.Location = New Point(12, 12)
-                    txtDescription.BringToFront()
+                    pnlCardMenu.Location = New Point(12, 12)
+                    pnlCardMenu.BringToFront()
                     ' Items come from "select ID,NAME", so field 0 is the ID and field 1 the name;
                     ' a name containing a comma shows only its part up to that comma.
-                    OpenCardName = ComboBox1.Text.Split(",")(1)
-                    OpenCard = ComboBox1.Text.Split(",")(0)
+                    OpenCardName = cmbCards.Text.Split(",")(1)
+                    OpenCard = cmbCards.Text.Split(",")(0)
                     ' Split replaces the whole array with one entry per returned column, so
                     ' Direction holds the five level modes of the opened card from here on.
                     Direction = DB.GetData("select LEVEL1_1_MODE,LEVEL1_2_MODE,LEVEL1_3_MODE,LEVEL1_4_MODE,LEVEL1_5_MODE from MAIN where ID=" & CStr(OpenCard)).Split(",")
                     lblKarteiName.Text = OpenCardName
                 End If
             Case "cmdDelete"
-                If ComboBox1.Text <> "" Then
+                If cmbCards.Text <> "" Then
                     'Info Anzeigen
                     Dim Abfrage As DialogResult
                     Dim OpenActualCardID As Integer
 
-                    Abfrage = MessageBox.Show("Willst du die Kartei " & ComboBox1.Text & " wirklich löschen?", "Kartei Löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    Abfrage = MessageBox.Show("Willst du die Kartei " & cmbCards.Text & " wirklich löschen?", "Kartei Löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     If Abfrage = Windows.Forms.DialogResult.Yes Then
                         'Loschen, loschen, kill
-                        OpenActualCardID = ComboBox1.Text.Split(",")(0)
+                        OpenActualCardID = cmbCards.Text.Split(",")(0)
                         ' Words are deleted before the deck row so no DATA row is left pointing at
                         ' a deck ID that no longer exists.
                         DB.SetData("delete from DATA where KARTEI_ID=" & CStr(OpenActualCardID))
@@ -187,8 +187,8 @@ Public Class frmMain
                     ' completion and on cancel.
                     Train.Unload()
                     'Jetzt kann man Eine neue Seite einblenden.
-                    txtDescription.Location = New Point(12, 12)
-                    txtDescription.BringToFront()
+                    pnlCardMenu.Location = New Point(12, 12)
+                    pnlCardMenu.BringToFront()
                     txtTrainingAnswer.Text = ""
                     txtTrainingAnswer.ForeColor = Color.Black
                     ' The level is counted again, since the round moved its words.
@@ -203,8 +203,8 @@ Public Class frmMain
                 If Abfrage = Windows.Forms.DialogResult.Yes Then
                     Train.Unload()
                     'Jetzt kann man Eine neue Seite einblenden.
-                    txtDescription.Location = New Point(12, 12)
-                    txtDescription.BringToFront()
+                    pnlCardMenu.Location = New Point(12, 12)
+                    pnlCardMenu.BringToFront()
                     txtTrainingAnswer.Text = ""
                     txtTrainingAnswer.ForeColor = Color.Black
                     cmbLevel_SelectedIndexChanged(cmbLevel, EventArgs.Empty)
@@ -223,7 +223,7 @@ Public Class frmMain
         End Select
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The database is loaded before LoadCards queries it.
         DB.LoadDB()
         LoadCards()
@@ -234,15 +234,13 @@ Public Class frmMain
         Data = DB.GetData("select ID,NAME from MAIN").Split(";")
 
 
-        ComboBox1.Items.Clear()
+        cmbCards.Items.Clear()
         For Each s In Data
-            ComboBox1.Items.Add(s)
+            cmbCards.Items.Add(s)
         Next
     End Sub
     Private Sub Button_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.MouseEnter, cmdNewWords.MouseEnter, cmdTrain.MouseEnter, cmdConfig.MouseEnter, cmdEnd.MouseEnter, cmdNew.MouseEnter, cmdOpen.MouseEnter, cmdDelete.MouseEnter, cmdTrainingNext.MouseEnter, cmdTrainingCheck.MouseEnter, cmdTrainingSolution.MouseEnter, cmdTrainingExit.MouseEnter
-        Dim Temp As Object
-        Temp = sender.Name
-        Select Case Temp
+        Select Case sender.Name
             Case "cmdExit"
                 lblDescriptionCard.Text = "Schliessen der Kartei und zurückkehren zum Menu."
             Case "cmdNewWords"
@@ -437,7 +435,7 @@ Public Class frmMain
         txtChangeWordsAnswer.Text = Values(2)
     End Sub
 
-    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCardConfig3.SelectedIndexChanged
+    Private Sub cmbCardConfig3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCardConfig3.SelectedIndexChanged
 
     End Sub
 

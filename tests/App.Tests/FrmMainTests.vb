@@ -10,7 +10,7 @@ Public Class FrmMainTests
     Public Sub DeckListIsLoadedOnStart()
         Seed()
         Form.Show()
-        Assert.Equal({"1,Englisch"}, Form.ComboBox1.Items.Cast(Of String)())
+        Assert.Equal({"1,Englisch"}, Form.cmbCards.Items.Cast(Of String)())
     End Sub
 
     <Fact>
@@ -28,7 +28,7 @@ Public Class FrmMainTests
         Answer(DialogResult.OK)
         Form.cmdNewCardCreate.PerformClick()
         Assert.Equal("1,O'Neil,Namen,0,0,0,0,0", DB.GetData("select * from MAIN"))
-        Assert.Contains("1,O'Neil", Form.ComboBox1.Items.Cast(Of String)())
+        Assert.Contains("1,O'Neil", Form.cmbCards.Items.Cast(Of String)())
         Assert.Equal({"Neu Kartei erstellen"}, Captions)
     End Sub
 
@@ -36,12 +36,12 @@ Public Class FrmMainTests
     Public Sub DeleteDeckAfterConfirmation()
         Seed("Haus,house,1")
         Form.Show()
-        Form.ComboBox1.SelectedIndex = 0
+        Form.cmbCards.SelectedIndex = 0
         Answer(DialogResult.No)
         Form.cmdDelete.PerformClick()
         Assert.Equal("1,Englisch", DB.GetData("select ID,NAME from MAIN"))
 
-        Form.ComboBox1.SelectedIndex = 0
+        Form.cmbCards.SelectedIndex = 0
         Answer(DialogResult.Yes, DialogResult.OK)
         Form.cmdDelete.PerformClick()
         Assert.Equal("", DB.GetData("select ID from MAIN") & DB.GetData("select ID from DATA"))
@@ -53,7 +53,7 @@ Public Class FrmMainTests
         Seed()
         OpenDeck()
         Assert.Equal("Englisch", Form.lblKarteiName.Text)
-        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlCardMenu))
         Form.cmdExit.PerformClick()
         Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlMainMenu))
     End Sub
@@ -164,7 +164,7 @@ Public Class FrmMainTests
         Answer(DialogResult.OK)
         Form.cmdTrainingNext.PerformClick()
         Assert.Equal({"Abgeschlossen"}, Captions)
-        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlCardMenu))
         Assert.Equal("3", DB.GetData("select LEVEL_W from DATA where DATA_A='" & First & "'"))
         Assert.Equal("1", DB.GetData("select LEVEL_W from DATA where DATA_A='" & Second & "'"))
     End Sub
@@ -227,7 +227,7 @@ Public Class FrmMainTests
         Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlTrainingMenu))
         Answer(DialogResult.Yes)
         Form.cmdTrainingExit.PerformClick()
-        Assert.Equal(0, Form.Controls.GetChildIndex(Form.txtDescription))
+        Assert.Equal(0, Form.Controls.GetChildIndex(Form.pnlCardMenu))
         Assert.Equal("3", DB.GetData("select sum(LEVEL_W) from DATA"))
         Form.cmdTrain.PerformClick()
         Assert.True(Form.cmdTrainingCheck.Enabled And Form.cmdTrainingSolution.Enabled)

@@ -67,7 +67,7 @@ Public MustInherit Class UI
     ''' <summary>Shows the form, opens the first deck and picks the word action with the given index.</summary>
     Protected Sub OpenDeck(Optional ByVal WordAction As Integer = -1)
         Form.Show()
-        Form.ComboBox1.SelectedIndex = 0
+        Form.cmbCards.SelectedIndex = 0
         Form.cmdOpen.PerformClick()
         If WordAction < 0 Then Return
         Form.cmbWords.SelectedIndex = WordAction
