@@ -48,17 +48,17 @@ Public Class clsTrain
             Case 0
                 ' The reply is prompt|index|words asked before this one|total, for example
                 ' "Haus|3|0|10". The index must come back to checkSolution as Position.
-                TempName = OpenWordList(Random).DataA & "|" & Random & "|" & UsedWords & "|" & CType(OpenWordList.GetUpperBound(0) + 1, String)
+                TempName = OpenWordList(Random).DataA & "|" & Random & "|" & UsedWords & "|" & (OpenWordList.GetUpperBound(0) + 1)
             Case 1
-                TempName = OpenWordList(Random).DataB & "|" & Random & "|" & UsedWords & "|" & CType(OpenWordList.GetUpperBound(0) + 1, String)
+                TempName = OpenWordList(Random).DataB & "|" & Random & "|" & UsedWords & "|" & (OpenWordList.GetUpperBound(0) + 1)
             Case 2
                 ' This is 1 or 2 and decides the side for this one question. checkSolution reads
                 ' it, so in mixed mode it must run before the next getNextWord overwrites it.
                 ActualQuestionDirection = CType(Int(Rnd * 2) + 1, Integer)
                 If ActualQuestionDirection = 1 Then
-                    TempName = OpenWordList(Random).DataA & "|" & Random & "|" & UsedWords & "|" & CType(OpenWordList.GetUpperBound(0) + 1, String)
+                    TempName = OpenWordList(Random).DataA & "|" & Random & "|" & UsedWords & "|" & (OpenWordList.GetUpperBound(0) + 1)
                 Else
-                    TempName = OpenWordList(Random).DataB & "|" & Random & "|" & UsedWords & "|" & CType(OpenWordList.GetUpperBound(0) + 1, String)
+                    TempName = OpenWordList(Random).DataB & "|" & Random & "|" & UsedWords & "|" & (OpenWordList.GetUpperBound(0) + 1)
                 End If
         End Select
         UsedWords += 1
@@ -143,18 +143,17 @@ Public Class clsTrain
         Dim x As Integer
 
         For x = 0 To OpenWordList.GetUpperBound(0)
-            DB.SetData("update DATA set LEVEL_W=" & CType(OpenWordList(x).Level, String) & " where ID=" & CType(OpenWordList(x).ID, String))
+            DB.SetData("update DATA set LEVEL_W=" & OpenWordList(x).Level & " where ID=" & OpenWordList(x).ID)
         Next
     End Sub
 
     Private Function CreateWordList(ByVal Level As Integer, ByVal Card As Integer) As Array
-        Dim TempCol As New Collection
         Dim TempData(-1) As Data
         Dim x As Integer
 
         ' Only words of one card box at one level are loaded; a level without words gives an
         ' empty list.
-        DB.SetData("select ID,DATA_A,DATA_B,LEVEL_W from DATA where KARTEI_ID=" & CType(Card, String) & " and LEVEL_w=" & CType(Level, String))
+        DB.SetData("select ID,DATA_A,DATA_B,LEVEL_W from DATA where KARTEI_ID=" & Card & " and LEVEL_w=" & Level)
         ' The field order ID, DATA_A, DATA_B, LEVEL_W must match the select list above. The fields
         ' are read from the recordset, so a comma or semicolon inside a word stays part of it.
         For x = 0 To DB.recSet.RecordCount - 1
