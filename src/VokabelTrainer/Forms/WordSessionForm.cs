@@ -208,11 +208,9 @@ namespace VokabelTrainer.Forms
                 // _wrongWordList but writes nothing to the database.
                 if (_currentWord.Level != 0)
                 {
-                    // tmpWord refers to the same object as _currentWord, so the lowered level also
-                    // applies to the word that moves to _wrongWordList below.
-                    WordModel tmpWord = _currentWord;
-                    tmpWord.Level = _currentWord.Level - 1;
-                    SqliteDataAccess.UpdateWord(tmpWord);
+                    // The lowered level also applies to the word that moves to _wrongWordList below.
+                    _currentWord.Level -= 1;
+                    SqliteDataAccess.UpdateWord(_currentWord);
 
                 }
                 // Moving the word from _wordList to _wrongWordList makes it come back after all
