@@ -300,12 +300,12 @@ namespace SmartDeviceApplication1
         private IEnumerator holGemischtenKistenEnumerator(int kiste)
         {
             // Every call reshuffles, so each pass through a box comes in a new random order.
-            return (IEnumerator)(this.mischen(this.indexListeAktuelleKiste(kiste))).GetEnumerator();
+            return this.mischen(this.indexListeAktuelleKiste(kiste)).GetEnumerator();
         }
 
         private IEnumerator holUngemischtenKistenEnumerator(int kiste)
         {
-            return (IEnumerator)(this.indexListeAktuelleKiste(kiste)).GetEnumerator();
+            return this.indexListeAktuelleKiste(kiste).GetEnumerator();
         }
 
         /*
