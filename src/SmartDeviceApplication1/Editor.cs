@@ -11,7 +11,7 @@ namespace SmartDeviceApplication1
 		public Editor()
 		{
 		}
-		private System.Windows.Forms.TextBox textBox1;
+		private System.Windows.Forms.TextBox inhaltTextBox;
 		private System.Windows.Forms.Label dateiLabel;
 		private System.Windows.Forms.Button cancelButton;
 		private System.Windows.Forms.Button saveButton;
@@ -19,17 +19,17 @@ namespace SmartDeviceApplication1
 		private string s;
 		private Microsoft.WindowsCE.Forms.InputPanel inputPanel1;
 		private System.Windows.Forms.SaveFileDialog saveFileDialog1;
-		private System.Windows.Forms.Button button1;
-		private System.Windows.Forms.Button button2;
+		private System.Windows.Forms.Button saveAsButton;
+		private System.Windows.Forms.Button inputButton;
 		private System.Windows.Forms.CheckBox WordWrap;
-		private System.Windows.Forms.NumericUpDown numericUpDown1;
-		private System.Windows.Forms.ComboBox comboBox1;
+		private System.Windows.Forms.NumericUpDown fontsizeUpDown;
+		private System.Windows.Forms.ComboBox fontnameComboBox;
 		private System.Drawing.FontStyle fontstyle = FontStyle.Bold;
 		private string fontname = "Sans Serif";
 		private float fontsize = 10;
-		private System.Windows.Forms.CheckBox checkBox1;
-		private System.Windows.Forms.Control c;
-		private System.Windows.Forms.Label label1;
+		private System.Windows.Forms.CheckBox fettCheckBox;
+		private System.Windows.Forms.Control ctr;
+		private System.Windows.Forms.Label zeichenLabel;
 		private string separator;
 		private string zeilenSeparator;
 		private System.Windows.Forms.Button separatorButton;
@@ -43,8 +43,8 @@ namespace SmartDeviceApplication1
 			InitializeComponent();
 			separatorButton.Text = separator;
 			zeilenSeparatorButton.Text = zeilenSeparator;
-			comboBox1.Text   = fontname;
-			c = ctr;
+			fontnameComboBox.Text   = fontname;
+			this.ctr = ctr;
 			dateiname = dn;
 			int lg = 0;
 			string inhalt = "";
@@ -80,11 +80,11 @@ namespace SmartDeviceApplication1
 					MessageBox.Show("Die Datei \r\n" + dateiname + "\r\n ist zu groß für NCF 1.1, bitte am Desktop bearbeiten!\r\nGröße der Datei ist > 64 kB!");
 					// The calling control was hidden while the editor is open; every path that
 					// closes the editor shows it again before Dispose.
-					c.Visible=true;
+					ctr.Visible=true;
 					Dispose();
 					return;
 				}
-				textBox1.Text = inhalt;
+				inhaltTextBox.Text = inhalt;
 				dateiLabel.Text = dateiname;
 			} 
 			else
@@ -107,35 +107,35 @@ namespace SmartDeviceApplication1
 		/// </summary>
 		private void InitializeComponent()
 		{
-			this.textBox1 = new System.Windows.Forms.TextBox();
+			this.inhaltTextBox = new System.Windows.Forms.TextBox();
 			this.dateiLabel = new System.Windows.Forms.Label();
 			this.cancelButton = new System.Windows.Forms.Button();
 			this.saveButton = new System.Windows.Forms.Button();
 			this.inputPanel1 = new Microsoft.WindowsCE.Forms.InputPanel();
 			this.saveFileDialog1 = new System.Windows.Forms.SaveFileDialog();
-			this.button1 = new System.Windows.Forms.Button();
-			this.button2 = new System.Windows.Forms.Button();
+			this.saveAsButton = new System.Windows.Forms.Button();
+			this.inputButton = new System.Windows.Forms.Button();
 			this.WordWrap = new System.Windows.Forms.CheckBox();
-			this.numericUpDown1 = new System.Windows.Forms.NumericUpDown();
-			this.comboBox1 = new System.Windows.Forms.ComboBox();
-			this.checkBox1 = new System.Windows.Forms.CheckBox();
-			this.label1 = new System.Windows.Forms.Label();
+			this.fontsizeUpDown = new System.Windows.Forms.NumericUpDown();
+			this.fontnameComboBox = new System.Windows.Forms.ComboBox();
+			this.fettCheckBox = new System.Windows.Forms.CheckBox();
+			this.zeichenLabel = new System.Windows.Forms.Label();
 			this.separatorButton = new System.Windows.Forms.Button();
 			this.zeilenSeparatorButton = new System.Windows.Forms.Button();
 			this.allCheckBox = new System.Windows.Forms.CheckBox();
 			// 
-			// textBox1
+			// inhaltTextBox
 			// 
-			this.textBox1.AcceptsTab = true;
-			this.textBox1.Font = new System.Drawing.Font("MS Reference Sans Serif", 9.75F, System.Drawing.FontStyle.Bold);
-			this.textBox1.MaxLength = 10000000;
-			this.textBox1.Multiline = true;
-			this.textBox1.ScrollBars = System.Windows.Forms.ScrollBars.Both;
-			this.textBox1.Size = new System.Drawing.Size(240, 200);
-			this.textBox1.Text = "";
-			this.textBox1.WordWrap = false;
-			this.textBox1.GotFocus += new System.EventHandler(this.textBox1_GotFocus);
-			this.textBox1.TextChanged += new System.EventHandler(this.textBox1_TextChanged);
+			this.inhaltTextBox.AcceptsTab = true;
+			this.inhaltTextBox.Font = new System.Drawing.Font("MS Reference Sans Serif", 9.75F, System.Drawing.FontStyle.Bold);
+			this.inhaltTextBox.MaxLength = 10000000;
+			this.inhaltTextBox.Multiline = true;
+			this.inhaltTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Both;
+			this.inhaltTextBox.Size = new System.Drawing.Size(240, 200);
+			this.inhaltTextBox.Text = "";
+			this.inhaltTextBox.WordWrap = false;
+			this.inhaltTextBox.GotFocus += new System.EventHandler(this.inhaltTextBox_GotFocus);
+			this.inhaltTextBox.TextChanged += new System.EventHandler(this.inhaltTextBox_TextChanged);
 			// 
 			// dateiLabel
 			// 
@@ -164,21 +164,21 @@ namespace SmartDeviceApplication1
 			// 
 			this.saveFileDialog1.Filter = "csv-Dateien|*.csv|txt-Dateien|*.txt|alle Dateien|*.*";
 			// 
-			// button1
+			// saveAsButton
 			// 
-			this.button1.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Bold);
-			this.button1.Location = new System.Drawing.Point(120, 264);
-			this.button1.Size = new System.Drawing.Size(120, 24);
-			this.button1.Text = "SAVE AS";
-			this.button1.Click += new System.EventHandler(this.button1_Click);
+			this.saveAsButton.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Bold);
+			this.saveAsButton.Location = new System.Drawing.Point(120, 264);
+			this.saveAsButton.Size = new System.Drawing.Size(120, 24);
+			this.saveAsButton.Text = "SAVE AS";
+			this.saveAsButton.Click += new System.EventHandler(this.saveAsButton_Click);
 			// 
-			// button2
+			// inputButton
 			// 
-			this.button2.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Bold);
-			this.button2.Location = new System.Drawing.Point(0, 240);
-			this.button2.Size = new System.Drawing.Size(120, 24);
-			this.button2.Text = "INPUT";
-			this.button2.Click += new System.EventHandler(this.button2_Click);
+			this.inputButton.Font = new System.Drawing.Font("Microsoft Sans Serif", 14.25F, System.Drawing.FontStyle.Bold);
+			this.inputButton.Location = new System.Drawing.Point(0, 240);
+			this.inputButton.Size = new System.Drawing.Size(120, 24);
+			this.inputButton.Text = "INPUT";
+			this.inputButton.Click += new System.EventHandler(this.inputButton_Click);
 			// 
 			// WordWrap
 			// 
@@ -188,50 +188,50 @@ namespace SmartDeviceApplication1
 			this.WordWrap.Text = "WW";
 			this.WordWrap.CheckStateChanged += new System.EventHandler(this.WordWrap_CheckStateChanged);
 			// 
-			// numericUpDown1
+			// fontsizeUpDown
 			// 
-			this.numericUpDown1.Location = new System.Drawing.Point(80, 296);
-			this.numericUpDown1.Maximum = new System.Decimal(new int[] {
+			this.fontsizeUpDown.Location = new System.Drawing.Point(80, 296);
+			this.fontsizeUpDown.Maximum = new System.Decimal(new int[] {
 																		   20,
 																		   0,
 																		   0,
 																		   0});
-			this.numericUpDown1.Minimum = new System.Decimal(new int[] {
+			this.fontsizeUpDown.Minimum = new System.Decimal(new int[] {
 																		   8,
 																		   0,
 																		   0,
 																		   0});
-			this.numericUpDown1.Size = new System.Drawing.Size(48, 20);
-			this.numericUpDown1.Value = new System.Decimal(new int[] {
+			this.fontsizeUpDown.Size = new System.Drawing.Size(48, 20);
+			this.fontsizeUpDown.Value = new System.Decimal(new int[] {
 																		 10,
 																		 0,
 																		 0,
 																		 0});
-			this.numericUpDown1.ValueChanged += new System.EventHandler(this.numericUpDown1_ValueChanged);
+			this.fontsizeUpDown.ValueChanged += new System.EventHandler(this.fontsizeUpDown_ValueChanged);
 			// 
-			// comboBox1
+			// fontnameComboBox
 			// 
-			this.comboBox1.Font = new System.Drawing.Font("Trebuchet MS", 8.25F, System.Drawing.FontStyle.Regular);
-			this.comboBox1.Items.Add("Courier New");
-			this.comboBox1.Items.Add("Sans Serif");
-			this.comboBox1.Location = new System.Drawing.Point(0, 296);
-			this.comboBox1.Size = new System.Drawing.Size(80, 24);
-			this.comboBox1.SelectedIndexChanged += new System.EventHandler(this.comboBox1_SelectedIndexChanged);
+			this.fontnameComboBox.Font = new System.Drawing.Font("Trebuchet MS", 8.25F, System.Drawing.FontStyle.Regular);
+			this.fontnameComboBox.Items.Add("Courier New");
+			this.fontnameComboBox.Items.Add("Sans Serif");
+			this.fontnameComboBox.Location = new System.Drawing.Point(0, 296);
+			this.fontnameComboBox.Size = new System.Drawing.Size(80, 24);
+			this.fontnameComboBox.SelectedIndexChanged += new System.EventHandler(this.fontnameComboBox_SelectedIndexChanged);
 			// 
-			// checkBox1
+			// fettCheckBox
 			// 
-			this.checkBox1.Checked = true;
-			this.checkBox1.CheckState = System.Windows.Forms.CheckState.Checked;
-			this.checkBox1.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F, System.Drawing.FontStyle.Bold);
-			this.checkBox1.Location = new System.Drawing.Point(168, 200);
-			this.checkBox1.Size = new System.Drawing.Size(32, 16);
-			this.checkBox1.Text = "F";
-			this.checkBox1.CheckStateChanged += new System.EventHandler(this.checkBox1_CheckStateChanged);
+			this.fettCheckBox.Checked = true;
+			this.fettCheckBox.CheckState = System.Windows.Forms.CheckState.Checked;
+			this.fettCheckBox.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F, System.Drawing.FontStyle.Bold);
+			this.fettCheckBox.Location = new System.Drawing.Point(168, 200);
+			this.fettCheckBox.Size = new System.Drawing.Size(32, 16);
+			this.fettCheckBox.Text = "F";
+			this.fettCheckBox.CheckStateChanged += new System.EventHandler(this.fettCheckBox_CheckStateChanged);
 			// 
-			// label1
+			// zeichenLabel
 			// 
-			this.label1.Location = new System.Drawing.Point(0, 200);
-			this.label1.Size = new System.Drawing.Size(168, 16);
+			this.zeichenLabel.Location = new System.Drawing.Point(0, 200);
+			this.zeichenLabel.Size = new System.Drawing.Size(168, 16);
 			// 
 			// separatorButton
 			// 
@@ -259,46 +259,46 @@ namespace SmartDeviceApplication1
 			this.Controls.Add(this.allCheckBox);
 			this.Controls.Add(this.zeilenSeparatorButton);
 			this.Controls.Add(this.separatorButton);
-			this.Controls.Add(this.label1);
-			this.Controls.Add(this.checkBox1);
-			this.Controls.Add(this.comboBox1);
-			this.Controls.Add(this.numericUpDown1);
+			this.Controls.Add(this.zeichenLabel);
+			this.Controls.Add(this.fettCheckBox);
+			this.Controls.Add(this.fontnameComboBox);
+			this.Controls.Add(this.fontsizeUpDown);
 			this.Controls.Add(this.WordWrap);
-			this.Controls.Add(this.button2);
-			this.Controls.Add(this.button1);
+			this.Controls.Add(this.inputButton);
+			this.Controls.Add(this.saveAsButton);
 			this.Controls.Add(this.saveButton);
 			this.Controls.Add(this.cancelButton);
 			this.Controls.Add(this.dateiLabel);
-			this.Controls.Add(this.textBox1);
+			this.Controls.Add(this.inhaltTextBox);
 			this.Text = "Editor";
 			this.WindowState = System.Windows.Forms.FormWindowState.Maximized;
 			this.Load += new System.EventHandler(this.Editor_Load);
 		}
 		#endregion
 
-		private void textBox1_TextChanged(object sender, System.EventArgs e)
+		private void inhaltTextBox_TextChanged(object sender, System.EventArgs e)
 		{
 			// The constructor counts loading the file as the first change, so only a count above 1
 			// marks the text as edited with "* ".
 			veraenderung++;
-			label1.ForeColor = Color.Black;
-			label1.Text = textBox1.Text.Length + "/64000, noch " + (64000 - textBox1.Text.Length) + " Zeichen";
+			zeichenLabel.ForeColor = Color.Black;
+			zeichenLabel.Text = inhaltTextBox.Text.Length + "/64000, noch " + (64000 - inhaltTextBox.Text.Length) + " Zeichen";
 			if (veraenderung>1) 
-				label1.Text = "* "+label1.Text;
+				zeichenLabel.Text = "* "+zeichenLabel.Text;
 			// Red from 63001 chars on as a warning; above 64000 a message box appears on every
 			// further change, but the text is not cut.
-			if (textBox1.Text.Length>63000) 
-				label1.ForeColor = Color.Red;
-			if (textBox1.Text.Length>64000) 
+			if (inhaltTextBox.Text.Length>63000) 
+				zeichenLabel.ForeColor = Color.Red;
+			if (inhaltTextBox.Text.Length>64000) 
 			{
-				label1.ForeColor = Color.Red;
+				zeichenLabel.ForeColor = Color.Red;
 				MessageBox.Show("Datei ist zu groß zum Weiterbearbeiten! Maximal 64000 Zeichen!");
 			} 
 		}
 
 		private void cancelButton_Click(object sender, System.EventArgs e)
 		{
-			c.Visible=true;
+			ctr.Visible=true;
 			this.Dispose();
 		}
 
@@ -320,7 +320,7 @@ namespace SmartDeviceApplication1
 				try
 				{
 					StreamWriter datei = new StreamWriter(dateiname);
-					datei.Write(textBox1.Text);
+					datei.Write(inhaltTextBox.Text);
 					datei.Flush();
 					datei.Close();
 				}
@@ -332,7 +332,7 @@ namespace SmartDeviceApplication1
 					return;
 				}
 				Cursor.Current = Cursors.Default;
-				c.Visible=true;
+				ctr.Visible=true;
 				this.Dispose();
 				
 			}
@@ -342,7 +342,7 @@ namespace SmartDeviceApplication1
 		
 		}
 
-		private void button1_Click(object sender, System.EventArgs e)
+		private void saveAsButton_Click(object sender, System.EventArgs e)
 		{
 			// Writes only to a name different from the current one; choosing the same name or
 			// cancelling leaves the editor open with nothing saved.
@@ -359,7 +359,7 @@ namespace SmartDeviceApplication1
 				try
 				{
 					StreamWriter datei = new StreamWriter(newFile);
-					datei.Write(textBox1.Text);
+					datei.Write(inhaltTextBox.Text);
 					datei.Flush();
 					datei.Close();
 				}
@@ -369,20 +369,19 @@ namespace SmartDeviceApplication1
 					MessageBox.Show("Fehler beim Speichern der Datei\r\n" + ex.Message);
 					return;
 				}
-				Cursor.Current = Cursors.WaitCursor;
 				Cursor.Current = Cursors.Default;
-				c.Visible=true;
+				ctr.Visible=true;
 				this.Dispose();
 				
 			}
 		}
 
-		private void textBox1_GotFocus(object sender, System.EventArgs e)
+		private void inhaltTextBox_GotFocus(object sender, System.EventArgs e)
 		{
 			this.inputPanel1.Enabled = true;
 		}
 
-		private void button2_Click(object sender, System.EventArgs e)
+		private void inputButton_Click(object sender, System.EventArgs e)
 		{
 			this.inputPanel1.Enabled = true;	
 		}
@@ -390,30 +389,30 @@ namespace SmartDeviceApplication1
 		private void WordWrap_CheckStateChanged(object sender, System.EventArgs e)
 		{
 			if (WordWrap.Checked)
-				textBox1.WordWrap = true;
+				inhaltTextBox.WordWrap = true;
 			else
-				textBox1.WordWrap = false;
+				inhaltTextBox.WordWrap = false;
 		}
 
-		private void numericUpDown1_ValueChanged(object sender, System.EventArgs e)
+		private void fontsizeUpDown_ValueChanged(object sender, System.EventArgs e)
 		{
-			fontsize = (float)numericUpDown1.Value;
-			textBox1.Font = new Font(fontname,fontsize,fontstyle);
+			fontsize = (float)fontsizeUpDown.Value;
+			inhaltTextBox.Font = new Font(fontname,fontsize,fontstyle);
 		}
 
-		private void checkBox1_CheckStateChanged(object sender, System.EventArgs e)
+		private void fettCheckBox_CheckStateChanged(object sender, System.EventArgs e)
 		{
-			if (checkBox1.Checked)
+			if (fettCheckBox.Checked)
 				fontstyle = FontStyle.Bold;
 			else
 				fontstyle = FontStyle.Regular;
-			textBox1.Font = new Font(fontname,fontsize,fontstyle);
+			inhaltTextBox.Font = new Font(fontname,fontsize,fontstyle);
 		}
 
-		private void comboBox1_SelectedIndexChanged(object sender, System.EventArgs e)
+		private void fontnameComboBox_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
-			fontname = comboBox1.Text;
-			textBox1.Font = new Font(fontname,fontsize,fontstyle);
+			fontname = fontnameComboBox.Text;
+			inhaltTextBox.Font = new Font(fontname,fontsize,fontstyle);
 		}
 
 		private void dateiLabel_ParentChanged(object sender, System.EventArgs e)
@@ -435,12 +434,12 @@ namespace SmartDeviceApplication1
 				if (d.Equals(DialogResult.Yes)) 
 				{
 					string auswahl = "";
-					textBox1.Focus();
-					if (textBox1.SelectionLength>0) 
+					inhaltTextBox.Focus();
+					if (inhaltTextBox.SelectionLength>0) 
 					{
-						auswahl = textBox1.Text.Substring(textBox1.SelectionStart,textBox1.SelectionLength);
+						auswahl = inhaltTextBox.Text.Substring(inhaltTextBox.SelectionStart,inhaltTextBox.SelectionLength);
 					}
-					string satz = textBox1.Text;
+					string satz = inhaltTextBox.Text;
 					string ausgabe = "";
 					int tmp = 0;
 					// Replaces every match of the selection with the separator, left to right and
@@ -466,18 +465,18 @@ namespace SmartDeviceApplication1
 						}
 					}
 					ausgabe += satz.Substring(tmp);
-					textBox1.Text = ausgabe;
+					inhaltTextBox.Text = ausgabe;
 				}
 			}
 			else 
 			{
-				textBox1.Focus();
+				inhaltTextBox.Focus();
 				// Inserts the separator at the caret and puts the caret right after it.
-				int auswahl = textBox1.SelectionStart;
-				string anfang = textBox1.Text.Substring(0,auswahl);
-				string ende = textBox1.Text.Substring(auswahl);
-				textBox1.Text = anfang + separator + ende;
-				textBox1.SelectionStart = auswahl+separator.Length;
+				int auswahl = inhaltTextBox.SelectionStart;
+				string anfang = inhaltTextBox.Text.Substring(0,auswahl);
+				string ende = inhaltTextBox.Text.Substring(auswahl);
+				inhaltTextBox.Text = anfang + separator + ende;
+				inhaltTextBox.SelectionStart = auswahl+separator.Length;
 			}
 		}
 
@@ -490,13 +489,13 @@ namespace SmartDeviceApplication1
 				if (d.Equals(DialogResult.Yes)) 
 				{
 					string auswahl = "";
-					textBox1.Focus();
-					if (textBox1.SelectionLength>0) 
+					inhaltTextBox.Focus();
+					if (inhaltTextBox.SelectionLength>0) 
 					{
-						auswahl = textBox1.Text.Substring(textBox1.SelectionStart,textBox1.SelectionLength);
+						auswahl = inhaltTextBox.Text.Substring(inhaltTextBox.SelectionStart,inhaltTextBox.SelectionLength);
 					}
 
-					string satz = textBox1.Text;
+					string satz = inhaltTextBox.Text;
 					string ausgabe = "";
 					int tmp = 0;
 					// Same replace-all walk as in separatorButton_Click, using the line separator.
@@ -510,17 +509,17 @@ namespace SmartDeviceApplication1
 						}
 					}
 					ausgabe += satz.Substring(tmp);
-					textBox1.Text = ausgabe;
+					inhaltTextBox.Text = ausgabe;
 				}
 			}
 			else 
 			{
-				textBox1.Focus();
-				int auswahl = textBox1.SelectionStart;
-				string anfang = textBox1.Text.Substring(0,auswahl);
-				string ende = textBox1.Text.Substring(auswahl);
-				textBox1.Text = anfang + zeilenSeparator + ende;
-				textBox1.SelectionStart = auswahl+zeilenSeparator.Length;
+				inhaltTextBox.Focus();
+				int auswahl = inhaltTextBox.SelectionStart;
+				string anfang = inhaltTextBox.Text.Substring(0,auswahl);
+				string ende = inhaltTextBox.Text.Substring(auswahl);
+				inhaltTextBox.Text = anfang + zeilenSeparator + ende;
+				inhaltTextBox.SelectionStart = auswahl+zeilenSeparator.Length;
 			}
 		}
 	}

@@ -189,21 +189,21 @@ public class HandheldTests : UI
     public void EditorShowsCountAndInsertsSeparatorsAtCaret()
     {
         var editor = Edit("Hunddog");
-        var text = Get<TextBox>(editor, "textBox1");
-        Assert.Equal("7/64000, noch 63993 Zeichen", Get<Label>(editor, "label1").Text);
+        var text = Get<TextBox>(editor, "inhaltTextBox");
+        Assert.Equal("7/64000, noch 63993 Zeichen", Get<Label>(editor, "zeichenLabel").Text);
         Assert.Equal(_file, Get<Label>(editor, "dateiLabel").Text);
         text.SelectionStart = 4;
         Get<Button>(editor, "separatorButton").PerformClick();
         Get<Button>(editor, "zeilenSeparatorButton").PerformClick();
         Assert.Equal("Hund;#dog", text.Text);
-        Assert.StartsWith("* ", Get<Label>(editor, "label1").Text);
+        Assert.StartsWith("* ", Get<Label>(editor, "zeichenLabel").Text);
     }
 
     [Fact]
     public void EditorReplacesEverySelectedAfterQuestion()
     {
         var editor = Edit("Hund,,dog,");
-        var text = Get<TextBox>(editor, "textBox1");
+        var text = Get<TextBox>(editor, "inhaltTextBox");
         Get<CheckBox>(editor, "allCheckBox").Checked = true;
         text.Select(4, 1);
         Answer(null, DialogResult.No);
@@ -228,15 +228,15 @@ public class HandheldTests : UI
     public void EditorSetsWrapFontSizeAndBold()
     {
         var editor = Edit("Hund;dog");
-        var text = Get<TextBox>(editor, "textBox1");
+        var text = Get<TextBox>(editor, "inhaltTextBox");
         Get<CheckBox>(editor, "WordWrap").CheckState = CheckState.Checked;
-        Get<ComboBox>(editor, "comboBox1").SelectedIndex = 0;
-        Get<NumericUpDown>(editor, "numericUpDown1").Value = 14;
-        Get<CheckBox>(editor, "checkBox1").CheckState = CheckState.Unchecked;
+        Get<ComboBox>(editor, "fontnameComboBox").SelectedIndex = 0;
+        Get<NumericUpDown>(editor, "fontsizeUpDown").Value = 14;
+        Get<CheckBox>(editor, "fettCheckBox").CheckState = CheckState.Unchecked;
         Assert.True(text.WordWrap);
         Assert.Equal(14, text.Font.Size);
         Assert.False(text.Font.Bold);
-        Get<Button>(editor, "button2").PerformClick();
+        Get<Button>(editor, "inputButton").PerformClick();
         Assert.True(Get<Microsoft.WindowsCE.Forms.InputPanel>(editor, "inputPanel1").Enabled);
     }
 
@@ -244,22 +244,22 @@ public class HandheldTests : UI
     public void EditorSavesSavesAsOrCancels()
     {
         var editor = Edit("Hund;dog");
-        Get<TextBox>(editor, "textBox1").Text = "Katze;cat";
+        Get<TextBox>(editor, "inhaltTextBox").Text = "Katze;cat";
         Get<Button>(editor, "cancelButton").PerformClick();
         Assert.True(editor.IsDisposed);
         Assert.Equal("Hund;dog", File.ReadAllText(_file));
 
         editor = Edit("Hund;dog");
-        Get<TextBox>(editor, "textBox1").Text = "Katze;cat";
+        Get<TextBox>(editor, "inhaltTextBox").Text = "Katze;cat";
         string copy = _file + ".csv";
         Answer(copy, DialogResult.OK);
-        Get<Button>(editor, "button1").PerformClick();
+        Get<Button>(editor, "saveAsButton").PerformClick();
         Assert.Equal("Katze;cat", File.ReadAllText(copy));
         Assert.Equal("Hund;dog", File.ReadAllText(_file));
         File.Delete(copy);
 
         editor = Edit("Hund;dog");
-        Get<TextBox>(editor, "textBox1").Text = "Katze;cat";
+        Get<TextBox>(editor, "inhaltTextBox").Text = "Katze;cat";
         Get<Button>(editor, "saveButton").PerformClick();
         Assert.True(editor.IsDisposed);
         Assert.Equal("Katze;cat", File.ReadAllText(_file));
@@ -281,7 +281,7 @@ public class HandheldTests : UI
         var editor = (Editor)Program.Start(new[] { "edit" }, Settings());
         editor.Show();
         Assert.Equal("Neue Datei", Get<Label>(editor, "dateiLabel").Text);
-        Get<TextBox>(editor, "textBox1").Text = "Maus;mouse";
+        Get<TextBox>(editor, "inhaltTextBox").Text = "Maus;mouse";
         File.Delete(_file);
         Answer(_file, DialogResult.OK);
         Get<Button>(editor, "saveButton").PerformClick();
